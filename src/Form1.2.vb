@@ -5,12 +5,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' GDI call used in PrintPage to read the printer's resolution and unprintable offset.
-    ''' </summary>
-    Declare Function GetDeviceCaps Lib "gdi32.dll" (ByVal hdc As IntPtr, _
-    ByVal capIndex As Integer) As Integer
-
-    ''' <summary>
     ''' GDI capability indices for GetDeviceCaps: vertical dots per inch, and the offset from the
     ''' top of the paper to the printable area.
     ''' </summary>
@@ -835,6 +829,165 @@ Partial Public Class Form1
 
         EAN8 = code
 
+    End Function
+
+    ''' <summary>
+    ''' Returns "" unless given exactly 12 digits; otherwise it appends the check digit and returns
+    ''' the font-encoded string: the first digit, digits 2 to 7 from set A or B as the first
+    ''' digit's parity pattern says, "*", digits 8 to 13, "+".
+    ''' </summary>
+    Public Function EAN13(ByVal chaine As String) As String
+        Dim i As Integer, code As String
+        Dim Parite As String
+
+        EAN13 = ""
+        If Len(chaine) <> 12 Then Exit Function
+
+        For i = 1 To 12
+            If Asc(Mid$(chaine, i, 1)) < Asc("0") Or _
+            Asc(Mid$(chaine, i, 1)) > Asc("9") Then Exit Function
+        Next i
+
+        chaine = chaine & CleDeControleEAN13(chaine)
+
+        ' One pattern per first digit: A for digits from 65, B for digits from 75.
+        Parite = Choose(Val(Mid$(chaine, 1, 1)) + 1, "AAAAAA", "AABABB", "AABBAB", "AABBBA", "ABAABB", _
+                        "ABBAAB", "ABBBAA", "ABABAB", "ABABBA", "ABBABA")
+
+        code = Mid$(chaine, 1, 1)
+        For i = 2 To 7
+            If Mid$(Parite, i - 1, 1) = "A" Then
+                code = code & Chr(65 + Val(Mid$(chaine, i, 1)))
+            Else
+                code = code & Chr(75 + Val(Mid$(chaine, i, 1)))
+            End If
+        Next i
+        code = code & "*"
+        For i = 8 To 13
+            code = code & Chr(97 + Val(Mid$(chaine, i, 1)))
+        Next i
+        code = code & "+"
+
+        EAN13 = code
+
+    End Function
+
+    ''' <summary>
+    ''' Check digit of a 7-digit EAN 8 code, as text: digits 7, 5, 3 and 1 weigh 3.
+    ''' </summary>
+    Public Function CleDeControleEAN8(ByVal chaine As String) As String
+        Dim i As Integer, T As Integer
+
+        For i = 7 To 1 Step -2
+            T = T + Val(Mid$(chaine, i, 1))
+        Next i
+        T = T * 3
+        For i = 6 To 1 Step -2
+            T = T + Val(Mid$(chaine, i, 1))
+        Next i
+
+        CleDeControleEAN8 = ((10 - (T Mod 10)) Mod 10).ToString
+    End Function
+
+    ''' <summary>
+    ''' Check digit of a 12-digit EAN 13 code, as text: even positions weigh 3.
+    ''' </summary>
+    Public Function CleDeControleEAN13(ByVal chaine As String) As String
+        Dim i As Integer, T As Integer
+
+        For i = 12 To 2 Step -2
+            T = T + Val(Mid$(chaine, i, 1))
+        Next i
+        T = T * 3
+        For i = 11 To 1 Step -2
+            T = T + Val(Mid$(chaine, i, 1))
+        Next i
+
+        CleDeControleEAN13 = ((10 - (T Mod 10)) Mod 10).ToString
+    End Function
+
+    ''' <summary>
+    ''' "Code 128" font string: start, data, modulo-103 check character, stop. "" for an empty code
+    ''' or a character outside ASCII 32 to 127.
+    ''' </summary>
+    Public Function Code128(ByVal chaine As String) As String
+        Code128 = Encoder128(chaine, False)
+    End Function
+
+    ''' <summary>
+    ''' As Code128, with FNC1 right after the start character.
+    ''' </summary>
+    Public Function EAN128(ByVal chaine As String) As String
+        EAN128 = Encoder128(chaine, True)
+    End Function
+
+    ''' <summary>
+    ''' Set C carries pairs of digits where that is shorter (a run of 4 digits, at the start or end,
+    ''' or of 6 inside the code), set B the rest. Symbol value v is drawn as Chr(v + 32) below 95
+    ''' and Chr(v + 100) from 95.
+    ''' </summary>
+    Private Function Encoder128(ByVal chaine As String, ByVal FNC1 As Boolean) As String
+        Dim valeurs As New List(Of Integer)
+        Dim i As Integer = 1
+        Dim jeuC As Boolean
+        Dim n As Integer = Len(chaine)
+
+        Encoder128 = ""
+        If n = 0 Then Exit Function
+        For Each c As Char In chaine
+            If AscW(c) < 32 Or AscW(c) > 127 Then Exit Function
+        Next
+
+        jeuC = ChiffresSuivants(chaine, 1) >= 4 Or (n = 2 And ChiffresSuivants(chaine, 1) = 2)
+        valeurs.Add(If(jeuC, 105, 104))
+        If FNC1 Then valeurs.Add(102)
+
+        While i <= n
+            If jeuC Then
+                If ChiffresSuivants(chaine, i) >= 2 Then
+                    valeurs.Add(Val(Mid$(chaine, i, 2)))
+                    i += 2
+                Else
+                    valeurs.Add(100)
+                    jeuC = False
+                End If
+            Else
+                Dim nbChiffres As Integer = ChiffresSuivants(chaine, i)
+                If (nbChiffres >= 4 And i + nbChiffres - 1 = n) Or nbChiffres >= 6 Then
+                    ' An odd run leaves its first digit in set B.
+                    If nbChiffres Mod 2 = 1 Then
+                        valeurs.Add(AscW(Mid$(chaine, i, 1)) - 32)
+                        i += 1
+                    End If
+                    valeurs.Add(99)
+                    jeuC = True
+                Else
+                    valeurs.Add(AscW(Mid$(chaine, i, 1)) - 32)
+                    i += 1
+                End If
+            End If
+        End While
+
+        Dim somme As Integer = valeurs(0)
+        For i = 1 To valeurs.Count - 1
+            somme += valeurs(i) * i
+        Next
+        valeurs.Add(somme Mod 103)
+        valeurs.Add(106)
+
+        Dim code As String = ""
+        For Each v As Integer In valeurs
+            code &= If(v < 95, ChrW(v + 32), ChrW(v + 100))
+        Next
+        Encoder128 = code
+    End Function
+
+    Private Function ChiffresSuivants(ByVal chaine As String, ByVal debut As Integer) As Integer
+        Dim nb As Integer = 0
+        While debut + nb <= Len(chaine) AndAlso Char.IsDigit(Mid$(chaine, debut + nb, 1))
+            nb += 1
+        End While
+        Return nb
     End Function
 
 

@@ -168,6 +168,20 @@ Partial Public Class Form1
         SauverCodeEnRegistry()
     End Sub
 
+    ''' <summary>
+    ''' Point size for the barcode font: the size asked for is meant for a 96 DPI screen, and it is
+    ''' reduced until one line of the font fits the height of RichTextBox1.
+    ''' </summary>
+    Function CalculTailleFontRichTextBox(ByVal Taille As Single, ByVal NomFont As String) As Single
+        Dim TailleFont As Single = Taille * 96 / DPIY
+        Dim g As Graphics = RichTextBox1.CreateGraphics()
+        While TailleFont > 8 AndAlso New Font(NomFont, TailleFont).GetHeight(g) > RichTextBox1.ClientSize.Height
+            TailleFont = TailleFont - 1
+        End While
+        g.Dispose()
+        Return TailleFont
+    End Function
+
     Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If RichTextBox1.Text.Length < 2 Then Exit Sub
         II = 0
@@ -426,6 +440,14 @@ Partial Public Class Form1
         FrmTableau.Button_Import_Excel.PerformClick()
     End Sub
 
+    Sub LancerImportOpenOffice()
+        If STATUTLICENCE = 2 Then Order_Proposition.ShowDialog() : Exit Sub
+        If secondniveau(15) = False Then Exit Sub
+        FrmTableau.Activate()
+        FrmTableau.Show()
+        FrmTableau.Button_ImportOpen_Office.PerformClick()
+    End Sub
+
     Private Sub ToolStripButton2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
         lancerTableau()
 
@@ -457,6 +479,39 @@ Partial Public Class Form1
 
     Private Sub PictureSite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureSite.Click
         LancerPageWeb3("https://www.barcode-vendor.example/BarcodeExpress.html")
+    End Sub
+
+    ''' <summary>
+    ''' Opens an address with the system's browser.
+    ''' </summary>
+    Sub LancerPageWeb3(ByVal url As String)
+        Try
+            Process.Start(url)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information, "Barcode Express")
+        End Try
+    End Sub
+
+    Sub Contact()
+        LancerPageWeb3("https://www.barcode-vendor.example/BarcodeExpress.html")
+    End Sub
+
+    ''' <summary>
+    ''' Themes of the main window: blue (the designer's colours), green and gray.
+    ''' </summary>
+    Sub col0()
+        Me.BackColor = Color.LightSteelBlue
+        GroupBox4.BackColor = Color.Silver
+    End Sub
+
+    Sub col1()
+        Me.BackColor = Color.DarkSeaGreen
+        GroupBox4.BackColor = Color.Honeydew
+    End Sub
+
+    Sub col2()
+        Me.BackColor = Color.DarkGray
+        GroupBox4.BackColor = Color.Gainsboro
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

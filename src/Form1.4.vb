@@ -70,7 +70,7 @@ Partial Public Class Form1
 
             Dim adresse As String
             Dim contenu As String
-            adresse = "https://www.editeur-logiciel.example/lanc/barcode/version.txt"
+            adresse = AdresseMiseAjour() & "version.txt"
             contenu = wc.DownloadString(adresse)
             If contenu <> "" Then
                 sRet = contenu
@@ -79,6 +79,14 @@ Partial Public Class Form1
         Catch ex As Exception
         End Try
         Return sRet
+    End Function
+
+    ''' <summary>
+    ''' Folder of the update server that holds version.txt and the update file; the MAJ setting
+    ''' points it elsewhere.
+    ''' </summary>
+    Public Function AdresseMiseAjour() As String
+        Return GetSetting("gxname", "nor", "MAJ", "https://www.editeur-logiciel.example/lanc/barcode/")
     End Function
 
     ''' <summary>
@@ -139,6 +147,21 @@ fin:
             End If
         End If
         Return valide
+    End Function
+
+    ''' <summary>
+    ''' Registered version still valid: no PIR mark is stored (the registration dialog's reset
+    ''' deletes it).
+    ''' </summary>
+    Public Function vval() As Boolean
+        Return GetSetting("gxname", "nor", "PIR", "") = ""
+    End Function
+
+    ''' <summary>
+    ''' Reader of the program's hidden strings; it hands its argument back as given.
+    ''' </summary>
+    Public Function ScreenYi(ByVal s As String) As String
+        Return s
     End Function
 
     Private Sub RichTextBox1_TextChanged(sender As System.Object, e As System.EventArgs) Handles RichTextBox1.TextChanged
