@@ -191,7 +191,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub TxtTitre_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtTitre_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtTitre.GotFocus
 
         ' The placeholder text is cleared on focus so it is never saved as a real title.
         If TxtTitre.Text = "Type a title here" Then TxtTitre.Text = ""
@@ -448,7 +448,7 @@ Partial Public Class Form1
         FrmTableau.Button_ImportOpen_Office.PerformClick()
     End Sub
 
-    Private Sub ToolStripButton2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click, TableauToolStripMenuItem.Click
         lancerTableau()
 
     End Sub
@@ -514,7 +514,7 @@ Partial Public Class Form1
         GroupBox4.BackColor = Color.Gainsboro
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Apercu()
 
     End Sub
@@ -567,7 +567,7 @@ Partial Public Class Form1
         End If
     End Function
 
-    Private Sub Button4_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
         impression()
     End Sub
@@ -581,14 +581,14 @@ Partial Public Class Form1
         Imprimer()
 
     End Sub
-    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
         Reglages.TabControl1.SelectTab(0)
         Reglages.ShowDialog()
     End Sub
 
 
 
-    Private Sub TxtTitre_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtTitre_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtTitre.TextChanged
         ' The placeholder is shown in grey, and real text uses the stored ARGB colour.
         If TxtTitre.Text = "Type a title here" Then
             TxtTitre.ForeColor = Color.DarkGray
@@ -609,7 +609,7 @@ Partial Public Class Form1
     ''' Rnd is seeded by Randomize. 10 * Rnd() lies in [0, 10), so each Floor gives one digit from 0
     ''' to 9.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCodeAleatoire.Click
         'création d'un code barre aléatoire
         Randomize()
         Dim strrandom As String
@@ -648,7 +648,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ButtonImgSuiv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonImgSuiv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonValider.Click
         creerCodebarre()
 
     End Sub
@@ -687,7 +687,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ToolStripMenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem8.Click
         CreerImage()
     End Sub
 

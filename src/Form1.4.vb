@@ -10,7 +10,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub DemandeDévoluationsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DemandeDévoluationsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DemandeDévoluationsToolStripMenuItem.Click
 
         Contact()
     End Sub
@@ -23,7 +23,7 @@ Partial Public Class Form1
         Help.ShowHelp(Me, "BarcodeExpressHelp.chm", HelpNavigator.TableOfContents)
     End Sub
 
-    Private Sub ToolStripNewVersionDispo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripNewVersionDispo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripNewVersionDispo.Click
         Dim r As String
         If NouvelleVersionDisponible() Then
             r = MessageBox.Show("A newer version of the software is available" + vbCrLf + "Do you want to download it now?", "Download the latest version", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2)
@@ -168,7 +168,7 @@ fin:
 
     End Sub
 
-    Private Sub PlanchesPrédéfiniesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub PlanchesPrédéfiniesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PlanchesPrédéfiniesToolStripMenuItem.Click
         ' The tab is selected before ShowDialog, which blocks until the dialog closes.
         Reglages.TabControl1.SelectTab(2)
         Reglages.ShowDialog()
@@ -178,7 +178,7 @@ fin:
 
     End Sub
 
-    Private Sub FAQToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub FAQToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles FAQToolStripMenuItem.Click
         Help.ShowHelp(Me, "BarcodeExpressHelp.chm", HelpNavigator.Topic, "html/FAQ.htm")
     End Sub
 

@@ -190,4 +190,182 @@ Partial Public Class Form1
         InitializeComponent()
     End Sub
 
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim enregistre As Boolean = False
+        Init_Reglages()
+
+        ' A missing licence file or folder means the trial.
+        Try
+            enregistre = clein()
+        Catch ex As Exception
+        End Try
+        If enregistre Then
+            STATUTLICENCE = 3
+            Combo_Code.Tag = "1"
+            Me.Text = "Barcode Express - Full Version"
+            DévérToolStripMenuItem.Enabled = False
+        Else
+            STATUTLICENCE = 0
+            Combo_Code.Tag = "0"
+            Me.Text = "Barcode Express - Trial Version"
+        End If
+
+        ' Launches are counted so that secondniveau tests real starts.
+        COMPTEURFIC_NUM = Val(GetSetting("gxname", "nor", "NBL", "0")) + 1
+        SaveSetting("gxname", "nor", "NBL", COMPTEURFIC_NUM.ToString)
+        Q2 = 1
+
+        For i As Integer = 1 To 100
+            Dim code As String = GetSetting("gxname", "nor", Trim(Str(i)), "")
+            If code <> "" Then Combo_Code.Items.Add(code)
+        Next
+        ListNbCodeBarres.Value = Math.Max(ListNbCodeBarres.Minimum, Math.Min(ListNbCodeBarres.Maximum, NBCODE_BARRES))
+
+        ' A title or comment kept at closing comes back with its box ticked.
+        If GetSetting("gxname", "nor", "MTI", "") <> "" Then
+            TxtTitre.Text = GetSetting("gxname", "nor", "MTI", "")
+            CheckBox1.Checked = True
+        End If
+        If GetSetting("gxname", "nor", "MCO", "") <> "" Then
+            TxtCommentaire.Text = GetSetting("gxname", "nor", "MCO", "")
+            CheckBox2.Checked = True
+        End If
+    End Sub
+
+    Private Sub Form1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+        If LANCEUNIQUE = 0 Then
+            LANCEUNIQUE = 1
+            Combo_Code.Focus()
+            ToolStripNewVersionDispo.Visible = NouvelleVersionDisponible()
+        End If
+    End Sub
+
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
+        SaveSetting("gxname", "nor", "MTI", If(CheckBox1.Checked, TxtTitre.Text, ""))
+        SaveSetting("gxname", "nor", "MCO", If(CheckBox2.Checked, TxtCommentaire.Text, ""))
+    End Sub
+
+    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        End
+    End Sub
+
+    ''' <summary>
+    ''' EAN 8 and EAN 13 take digits and control keys only. On an AZERTY keyboard the unshifted
+    ''' digit row becomes its digit, with one notice.
+    ''' </summary>
+    Private Sub Combo_Code_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Combo_Code.KeyPress
+        If Not (RadioButtonEAN8.Checked Or RadioButtonEAN13.Checked) Then Exit Sub
+        If Char.IsControl(e.KeyChar) Or (e.KeyChar >= "0"c And e.KeyChar <= "9"c) Then Exit Sub
+
+        Dim rang As Integer = "&é""'(-è_çà".IndexOf(e.KeyChar)
+        If rang >= 0 Then
+            e.KeyChar = "1234567890"(rang)
+            If NBENVOI = 0 Then MsgBox("AZERTY keyboard: the digits typed without Shift are turned into digits.", MsgBoxStyle.Information, "Barcode Express")
+            NBENVOI = NBENVOI + 1
+        Else
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub RadioButtonEAN8_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButtonEAN8.CheckedChanged
+        If RadioButtonEAN8.Checked Then ChangerTypeCode(1, 7, "7 digit code", "EAN 8", "(7+1 digits)")
+    End Sub
+
+    Private Sub RadioButtonEAN13_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButtonEAN13.CheckedChanged
+        If RadioButtonEAN13.Checked Then ChangerTypeCode(2, 12, "12 digit code", "EAN 13", "(12+1 digits)")
+    End Sub
+
+    Private Sub RadioButtonEAN128_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButtonEAN128.CheckedChanged
+        If RadioButtonEAN128.Checked Then ChangerTypeCode(3, 40, "EAN 128 code", "EAN 128", "")
+    End Sub
+
+    Private Sub RadioButtonCode128_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButtonCode128.CheckedChanged
+        If RadioButtonCode128.Checked Then ChangerTypeCode(4, 40, "Code 128 code", "CODE 128", "")
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the type in TYC (1 to 4), sets the code box's length and the labels, and makes the code
+    ''' fit the new type: EAN codes keep their digits only, up to their length.
+    ''' </summary>
+    Private Sub ChangerTypeCode(ByVal Type As Integer, ByVal Longueur As Integer, ByVal Libelle As String, ByVal NomType As String, ByVal Chiffres As String)
+        Dim EAN As Boolean = (Type <= 2)
+        Dim code As String = Combo_Code.Text
+
+        ' The designer checks EAN 13 before Load has set Combo_Code.Tag: that choice is not kept.
+        If Combo_Code.Tag IsNot Nothing Then SaveSetting("gxname", "nor", "TYC", Type.ToString)
+        Combo_Code.MaxLength = Longueur
+        Label2.Text = Libelle
+        Label1.Visible = EAN
+        LabelCleControle.Visible = EAN
+        LabelCleControle.Text = ""
+        TextBox_CodeDessous.Text = ""
+        RichTextBox1.Text = ""
+        ToolStripTypeCode.Text = NomType
+        ToolStripStatusDigits.Text = Chiffres
+
+        If EAN Then code = New String(code.Where(Function(c) c >= "0"c And c <= "9"c).ToArray())
+        If code.Length > Longueur Then code = code.Substring(0, Longueur)
+        If code <> Combo_Code.Text Then
+            Combo_Code.Text = code
+        Else
+            Combo_Code_TextChanged(Combo_Code, System.EventArgs.Empty)
+        End If
+        If Not EAN And code.Length > 1 Then creerCodebarre()
+    End Sub
+
+    Private Sub QuitterToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles QuitterToolStripMenuItem1.Click
+        Me.Close()
+    End Sub
+
+    Private Sub AperçuAvantImpressionToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AperçuAvantImpressionToolStripMenuItem1.Click
+        Apercu()
+    End Sub
+
+    Private Sub ImprimerToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImprimerToolStripMenuItem2.Click
+        impression()
+    End Sub
+
+    Private Sub ImporterVersExcelToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImporterVersExcelToolStripMenuItem.Click
+        LancerImportExcel()
+    End Sub
+
+    Private Sub ImporterVersOpenOfficeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImporterVersOpenOfficeToolStripMenuItem.Click
+        LancerImportOpenOffice()
+    End Sub
+
+    Private Sub DévérToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DévérToolStripMenuItem.Click
+        deve.ShowDialog()
+    End Sub
+
+    Private Sub ContacterLauteurToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContacterLauteurToolStripMenuItem.Click
+        Contact()
+    End Sub
+
+    Private Sub VersionComplèteToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VersionComplèteToolStripMenuItem.Click
+        LancerPageWeb3("https://www.barcode-vendor.example/BarcodeExpress.html")
+    End Sub
+
+    Private Sub BleuToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BleuToolStripMenuItem.Click
+        col0()
+        ChoisirTheme(BleuToolStripMenuItem, "0")
+    End Sub
+
+    Private Sub VertToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VertToolStripMenuItem.Click
+        col1()
+        ChoisirTheme(VertToolStripMenuItem, "1")
+    End Sub
+
+    Private Sub GrisToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrisToolStripMenuItem.Click
+        col2()
+        ChoisirTheme(GrisToolStripMenuItem, "2")
+    End Sub
+
+    Private Sub ChoisirTheme(ByVal Choix As ToolStripMenuItem, ByVal Theme As String)
+        BleuToolStripMenuItem.Checked = (Choix Is BleuToolStripMenuItem)
+        VertToolStripMenuItem.Checked = (Choix Is VertToolStripMenuItem)
+        GrisToolStripMenuItem.Checked = (Choix Is GrisToolStripMenuItem)
+        THEME_COULEUR = Theme
+        SaveSetting("gxname", "nor", "THC", Theme)
+    End Sub
+
 End Class
