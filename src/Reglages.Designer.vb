@@ -170,6 +170,14 @@ Partial Class Reglages
         CType(Me.NbEtiquettesRouleau, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.NumericLargeurEtiquette, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.NumericHauteurEtiquette, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TrackBarEspaceVertical.Maximum = 120
+        Me.TrackBarEspaceTitre.Maximum = 40
+        Me.TrackBarEspaceTitre.Minimum = 8
+        Me.TrackBarComment.Maximum = 45
+        Me.TrackBarDecalHorizontal.Maximum = 40
+        Me.TrackBarDecalHorizontal.Minimum = -40
+        Me.TrackBarDecalVertical.Maximum = 35
+        Me.TrackBarDecalVertical.Minimum = -35
         Me.GroupBoxA4.SuspendLayout()
         Me.GroupBoxUS_Letter.SuspendLayout()
         Me.GroupBoxA5.SuspendLayout()
@@ -746,7 +754,6 @@ Partial Class Reglages
         Me.TrackBarEspaceVertical.BackColor = System.Drawing.Color.White
         Me.TrackBarEspaceVertical.LargeChange = 25
         Me.TrackBarEspaceVertical.Location = New System.Drawing.Point(29, 44)
-        Me.TrackBarEspaceVertical.Maximum = 120
         Me.TrackBarEspaceVertical.Name = "TrackBarEspaceVertical"
         Me.TrackBarEspaceVertical.Size = New System.Drawing.Size(181, 45)
         Me.TrackBarEspaceVertical.TabIndex = 14
@@ -810,8 +817,6 @@ Partial Class Reglages
         Me.TrackBarEspaceTitre.BackColor = System.Drawing.Color.White
         Me.TrackBarEspaceTitre.LargeChange = 1
         Me.TrackBarEspaceTitre.Location = New System.Drawing.Point(29, 44)
-        Me.TrackBarEspaceTitre.Maximum = 40
-        Me.TrackBarEspaceTitre.Minimum = 8
         Me.TrackBarEspaceTitre.Name = "TrackBarEspaceTitre"
         Me.TrackBarEspaceTitre.Size = New System.Drawing.Size(181, 45)
         Me.TrackBarEspaceTitre.TabIndex = 16
@@ -874,7 +879,6 @@ Partial Class Reglages
         Me.TrackBarComment.BackColor = System.Drawing.Color.White
         Me.TrackBarComment.LargeChange = 1
         Me.TrackBarComment.Location = New System.Drawing.Point(30, 40)
-        Me.TrackBarComment.Maximum = 45
         Me.TrackBarComment.Name = "TrackBarComment"
         Me.TrackBarComment.Size = New System.Drawing.Size(181, 45)
         Me.TrackBarComment.TabIndex = 18
@@ -1046,8 +1050,6 @@ Partial Class Reglages
         Me.TrackBarDecalHorizontal.BackColor = System.Drawing.Color.White
         Me.TrackBarDecalHorizontal.LargeChange = 1
         Me.TrackBarDecalHorizontal.Location = New System.Drawing.Point(42, 102)
-        Me.TrackBarDecalHorizontal.Maximum = 40
-        Me.TrackBarDecalHorizontal.Minimum = -40
         Me.TrackBarDecalHorizontal.Name = "TrackBarDecalHorizontal"
         Me.TrackBarDecalHorizontal.Size = New System.Drawing.Size(181, 45)
         Me.TrackBarDecalHorizontal.TabIndex = 11
@@ -1079,8 +1081,6 @@ Partial Class Reglages
         Me.TrackBarDecalVertical.BackColor = System.Drawing.Color.White
         Me.TrackBarDecalVertical.LargeChange = 1
         Me.TrackBarDecalVertical.Location = New System.Drawing.Point(42, 32)
-        Me.TrackBarDecalVertical.Maximum = 35
-        Me.TrackBarDecalVertical.Minimum = -35
         Me.TrackBarDecalVertical.Name = "TrackBarDecalVertical"
         Me.TrackBarDecalVertical.Size = New System.Drawing.Size(181, 45)
         Me.TrackBarDecalVertical.TabIndex = 9
