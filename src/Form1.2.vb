@@ -718,7 +718,7 @@ Partial Public Class Form1
         pDoc.DefaultPageSettings.PaperSize = New PaperSize
         pDoc.PrinterSettings.PrinterName = Me.IMPRIMANTE
 
-        pDoc.DefaultPageSettings.PrinterResolution = New PrinterResolution
+        pDoc.DefaultPageSettings.PrinterResolution = New PrinterResolution With {.X = pDoc.PrinterSettings.DefaultPageSettings.PrinterResolution.X, .Y = pDoc.PrinterSettings.DefaultPageSettings.PrinterResolution.Y}
         pDoc.DefaultPageSettings.PrinterResolution.Kind = Me.QUALITE_IMPRESSION
         ' PaperSize is in hundredths of an inch, so 29.7 cm × 39.4 gives 1170.
         pDoc.DefaultPageSettings.PaperSize.Height = Me.HAUTEUR_PAGE * 3.94 * 10
@@ -759,7 +759,7 @@ Partial Public Class Form1
         pDoc.DefaultPageSettings.PaperSize = New PaperSize
         pDoc.PrinterSettings.PrinterName = Me.IMPRIMANTE
 
-        pDoc.DefaultPageSettings.PrinterResolution = New PrinterResolution
+        pDoc.DefaultPageSettings.PrinterResolution = New PrinterResolution With {.X = pDoc.PrinterSettings.DefaultPageSettings.PrinterResolution.X, .Y = pDoc.PrinterSettings.DefaultPageSettings.PrinterResolution.Y}
         pDoc.DefaultPageSettings.PrinterResolution.Kind = Me.QUALITE_IMPRESSION
         pDoc.DefaultPageSettings.PaperSize.Height = Me.HAUTEUR_PAGE * 3.94 * 10
         pDoc.DefaultPageSettings.PaperSize.Width = Me.LARGEUR_PAGE * 3.94 * 10

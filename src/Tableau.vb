@@ -16,7 +16,7 @@ Public Class Tableau
         Dim pd As System.Windows.Forms.PrintDialog = Nothing
         pDoc.DefaultPageSettings.PaperSize = New System.Drawing.Printing.PaperSize
         pDoc.PrinterSettings.PrinterName = Barcode.Form1.IMPRIMANTE
-        pDoc.DefaultPageSettings.PrinterResolution = New System.Drawing.Printing.PrinterResolution
+        pDoc.DefaultPageSettings.PrinterResolution = New System.Drawing.Printing.PrinterResolution With {.X = pDoc.PrinterSettings.DefaultPageSettings.PrinterResolution.X, .Y = pDoc.PrinterSettings.DefaultPageSettings.PrinterResolution.Y}
         pDoc.DefaultPageSettings.PrinterResolution.Kind = Barcode.Form1.QUALITE_IMPRESSION
         pDoc.DefaultPageSettings.PaperSize.Height = Barcode.Form1.HAUTEUR_PAGE * 3.94 * 10
         pDoc.DefaultPageSettings.PaperSize.Width = Barcode.Form1.LARGEUR_PAGE * 3.94 * 10  'impression portrait
@@ -563,7 +563,7 @@ Public Class Tableau
         Dim pd As System.Windows.Forms.PrintDialog = Nothing
         pDoc.DefaultPageSettings.PaperSize = New System.Drawing.Printing.PaperSize
         pDoc.PrinterSettings.PrinterName = Barcode.Form1.IMPRIMANTE
-        pDoc.DefaultPageSettings.PrinterResolution = New System.Drawing.Printing.PrinterResolution
+        pDoc.DefaultPageSettings.PrinterResolution = New System.Drawing.Printing.PrinterResolution With {.X = pDoc.PrinterSettings.DefaultPageSettings.PrinterResolution.X, .Y = pDoc.PrinterSettings.DefaultPageSettings.PrinterResolution.Y}
         pDoc.DefaultPageSettings.PrinterResolution.Kind = Barcode.Form1.QUALITE_IMPRESSION
         pDoc.DefaultPageSettings.PaperSize.Height = Barcode.Form1.HAUTEUR_PAGE * 3.94 * 10
         pDoc.DefaultPageSettings.PaperSize.Width = Barcode.Form1.LARGEUR_PAGE * 3.94 * 10  'impression portrait

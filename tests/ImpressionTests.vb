@@ -1,0 +1,51 @@
+Imports System.Drawing.Printing
+Imports System.Reflection
+
+Public Class ImpressionTests
+
+    Private Shared Function Pages(ByVal F As Barcode.Form1, ByVal Copies As Integer) As Integer
+        Dim Apercu As New PreviewPrintController
+        F.NBCODE_BARRES = Copies
+        F.pDoc.PrintController = Apercu
+        F.pDoc.Print()
+        Return Apercu.GetPreviewPageInfo().Length
+    End Function
+
+    <Fact>
+    Public Sub ColonnesEtLignesSelonLaPage()
+        Dim F As New Barcode.Form1
+        Assert.Equal(4, F.CalculNbColonnes(33.1, 100, 185, 210))
+        Assert.Equal(1, F.CalculNbColonnes(33.1, 100, 900, 210))
+        Assert.Equal(8, F.CalculNbLignes(75, 128, 297))
+        Assert.Equal(1, F.CalculNbLignes(75, 2000, 297))
+    End Sub
+
+    <Fact>
+    Public Sub PasVerticalSelonEspaceEtTexteDessous()
+        Dim F As New Barcode.Form1
+        Dim Police As New System.Drawing.Font("Arial", 24)
+        F.ESPACE_ENTRE_CADRES = 0
+        F.RadioButtonEAN13.Checked = True
+        Dim Pas As Single = F.calcul_Pas_y(Police, 1, 1.3, 1, 14)
+        F.ESPACE_ENTRE_CADRES = 50
+        Assert.Equal(Pas + 25, F.calcul_Pas_y(Police, 1, 1.3, 1, 14), 3)
+        F.RadioButtonCode128.Checked = True
+        Assert.Equal(Pas + 25 + 16, F.calcul_Pas_y(Police, 1, 1.3, 1, 14), 3)
+    End Sub
+
+    <Fact>
+    Public Sub SautsDePageSansPageBlanche()
+        Dim F As New Barcode.Form1
+        F.GetType().GetMethod("Init_Reglages", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, Nothing)
+        F.RadioButtonEAN13.Checked = True
+        F.Combo_Code.Text = "123456789012"
+        Dim ParPage As Integer = 0
+        While Pages(F, ParPage + 1) = 1
+            ParPage += 1
+        End While
+        Assert.True(ParPage > 1)
+        Assert.Equal(2, Pages(F, 2 * ParPage))
+        Assert.Equal(3, Pages(F, 2 * ParPage + 1))
+    End Sub
+
+End Class
