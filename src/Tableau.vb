@@ -631,10 +631,10 @@ Public Class Tableau
         DataGridViewCode.EndEdit()
         Dim ROWINI As String
 
-        Dim idRowCount As Integer = DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Displayed)
+        Dim idRowCount As Integer = DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Visible)
         If idRowCount > 0 Then
             If (Form1.Combo_Code.Tag = "0" Or Form1.STATUTLICENCE = 1) Then
-                If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Displayed) > 14 Then
+                If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Visible) > 14 Then
                     Dim reponse As String = MsgBox("The trial version is limited to 15 rows" & vbCrLf & "To remove this limitation, you must purchase the full version (unlimited number of rows)." & vbCrLf & "Do you want to buy the full version now?", MsgBoxStyle.YesNo, "Trial version")
                     If reponse = vbYes Then
                         Form1.VersionComplèteToolStripMenuItem.PerformClick()
@@ -646,7 +646,7 @@ Public Class Tableau
             If Form1.STATUTLICENCE = 3 Then
                 If Form1.VCOMP = False Then
                     If Form1.vval = False Then
-                        If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Displayed) > 14 Then
+                        If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Visible) > 14 Then
 
                             Showmsgpi()
                             Exit Sub
@@ -675,7 +675,7 @@ Public Class Tableau
 
     Private Sub BindingNavigatorDeleteItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorDeleteItem.Click
 
-        Dim idRowCount As Integer = DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Displayed)
+        Dim idRowCount As Integer = DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Visible)
         If idRowCount > 0 Then
             For i As Single = 0 To DataGridViewCode.RowCount - 1
                 For j As Integer = 0 To DataGridViewCode.ColumnCount - 1
@@ -775,7 +775,7 @@ Public Class Tableau
 
                 j += 1
                 If (Form1.Combo_Code.Tag = "0" Or Form1.STATUTLICENCE = 1) Then
-                    If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Displayed) > 14 Then
+                    If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Visible) > 14 Then
                         Dim reponse As String = MsgBox("The trial version is limited to 15 rows" & vbCrLf & "To remove this limitation, you must purchase the full version (unlimited number of rows)." & vbCrLf & "Do you want to buy the full version now?", MsgBoxStyle.YesNo, "Trial version")
                         If reponse = vbYes Then
                             Form1.VersionComplèteToolStripMenuItem.PerformClick()
@@ -878,7 +878,7 @@ Public Class Tableau
             Dim indice_derniere_ligne As Integer
 
             If (Form1.Combo_Code.Tag = "0" Or Form1.STATUTLICENCE = 1) Then
-                If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Displayed) > 14 Then
+                If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Visible) > 14 Then
                     Dim reponse As String = MsgBox("The trial version is limited to 15 rows" & vbCrLf & "To remove this limitation, you must purchase the full version (unlimited number of rows)." & vbCrLf & "Do you want to buy the full version now?", MsgBoxStyle.YesNo, "Trial version")
                     If reponse = vbYes Then
                         Form1.VersionComplèteToolStripMenuItem.PerformClick()
@@ -889,7 +889,7 @@ Public Class Tableau
             If Form1.STATUTLICENCE = 3 Then
                 If Form1.VCOMP = False Then
                     If Form1.vval = False Then
-                        If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Displayed) > 14 Then
+                        If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Visible) > 14 Then
 
                             Showmsgpi()
                             Exit Sub
@@ -1080,7 +1080,7 @@ Public Class Tableau
                     If (Form1.Combo_Code.Tag = "0" Or Form1.STATUTLICENCE = 1) Then
 
 
-                        If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Displayed) > 14 Then
+                        If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Visible) > 14 Then
                             Dim reponse As String = MsgBox("The trial version is limited to 15 rows" & vbCrLf & "To remove this limitation, you must purchase the full version (unlimited number of rows)." & vbCrLf & "Do you want to buy the full version now?", MsgBoxStyle.YesNo, "Trial version")
                             If reponse = vbYes Then
                                 Form1.VersionComplèteToolStripMenuItem.PerformClick()
@@ -1093,7 +1093,7 @@ Public Class Tableau
                     End If
                     If BdDok_Display = False Then
                         If Form1.STATUTLICENCE = 3 AndAlso Form1.VCOMP = False AndAlso Form1.vval = False Then
-                            If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Displayed) > 14 Then
+                            If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Visible) > 14 Then
 
 
                                 Dim BdD As Long = FilesizeBdD(FILENAME)
@@ -1266,7 +1266,7 @@ Public Class Tableau
 
                     If (Form1.Combo_Code.Tag = "0" Or Form1.STATUTLICENCE = 1) Then
 
-                        If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Displayed) > 14 Then
+                        If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Visible) > 14 Then
                             Dim reponse As String = MsgBox("The trial version is limited to 15 rows" & vbCrLf & "To remove this limitation, you must purchase the full version (unlimited number of rows)." & vbCrLf & "Do you want to buy the full version now?", MsgBoxStyle.YesNo, "Trial version")
                             If reponse = vbYes Then
                                 Form1.VersionComplèteToolStripMenuItem.PerformClick()
@@ -1282,7 +1282,7 @@ Public Class Tableau
                         If Form1.STATUTLICENCE = 3 Then
                             If Form1.VCOMP = False Then
                                 If Form1.vval = False Then
-                                    If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Displayed) > 14 Then
+                                    If DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Visible) > 14 Then
 
                                         Dim BdD As Long = FilesizeBdD(FILENAME)
                                         If BdD > 18000 Or BdD < 17400 Then

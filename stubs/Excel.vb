@@ -24,7 +24,9 @@ Namespace Excel
                     Dim feuille As New Worksheet
                     While lecteur.Read()
                         Dim ligne(lecteur.FieldCount - 1) As Object
-                        lecteur.GetValues(ligne)
+                        For i As Integer = 0 To lecteur.FieldCount - 1
+                            ligne(i) = lecteur.GetValue(i)
+                        Next
                         feuille.Lignes.Add(ligne)
                     End While
                     Feuilles.Add(feuille)
@@ -41,6 +43,12 @@ Namespace Excel
 
         Public Sub Close()
         End Sub
+
+        Friend ReadOnly Property Nombre As Integer
+            Get
+                Return Feuilles.Count
+            End Get
+        End Property
     End Class
 
     Public Class Worksheet

@@ -1,0 +1,88 @@
+Imports System.IO
+Imports System.Reflection
+
+Public Class TableauTests
+
+    Private ReadOnly Principale As Barcode.Form1 = Barcode.My.MyProject.Forms.Form1
+    Private ReadOnly T As Barcode.Tableau
+
+    Public Sub New()
+        Principale.GetType().GetMethod("Form1_Load", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Principale, {Principale, EventArgs.Empty})
+        T = Principale.FrmTableau
+        T.DataGridViewCode.Rows.Clear()
+    End Sub
+
+    Private Shared Function Donnee(ByVal Nom As String) As String
+        Return Path.Combine(Path.GetDirectoryName(GetType(TableauTests).Assembly.Location), "data", Nom)
+    End Function
+
+    <Theory>
+    <InlineData("feuille.xlsx", "LancerImportExcel")>
+    <InlineData("feuille.xls", "LancerImportExcel")>
+    <InlineData("feuille.ods", "LancerImportOpenOffice")>
+    Public Sub ImportLimiteA15LignesEnEssai(ByVal Fichier As String, ByVal Lancer As String)
+        Dim Touches As New Clavier("type " & Donnee(Fichier), "key Return", "key Tab Return", "key Return")
+        CallByName(Principale, Lancer, CallType.Method)
+        Assert.Equal(15, T.DataGridViewCode.RowCount)
+        Assert.Equal("EAN 13", T.DataGridViewCode.Rows(0).Cells("Type").Value)
+        Assert.Equal("400000000001", T.DataGridViewCode.Rows(0).Cells("Code").Value)
+        Assert.Equal("Titre 15", T.DataGridViewCode.Rows(14).Cells("Titre").Value)
+        Assert.Equal("1", T.DataGridViewCode.Rows(14).Cells("Nombre").Value)
+    End Sub
+
+    <Fact>
+    Public Sub FeuilleTabEnregistreeEtRouverte()
+        T.Show()
+        For i As Integer = 1 To 3
+            T.DataGridViewCode.Rows.Add("EAN 8", "765432" & i, "Titre " & i, "", i.ToString)
+        Next
+        Dim Chemin As String = Path.Combine(Path.GetTempPath(), "feuille-test.tab")
+        File.Delete(Chemin)
+        Dim Touches As New Clavier("type " & Chemin, "key Return")
+        T.Enregistrer.PerformClick()
+        T.DataGridViewCode.Rows.Clear()
+        T.OpenFileChrono(Chemin)
+        Assert.Equal(3, T.DataGridViewCode.RowCount)
+        Assert.Equal("7654322", T.DataGridViewCode.Rows(1).Cells("Code").Value)
+        Assert.Equal("Titre 3", T.DataGridViewCode.Rows(2).Cells("Titre").Value)
+        Assert.Equal("3", T.DataGridViewCode.Rows(2).Cells("Nombre").Value)
+    End Sub
+
+    <Fact>
+    Public Sub SerieAvecZerosPrefixeEtSuffixe()
+        Dim G As New Barcode.GenererSerie
+        G.ComboFormat.Text = "EAN 128"
+        G.TextBoxDe.Text = "007"
+        G.TextBoxA.Text = "12"
+        G.TextBoxPrefixe.Text = "A"
+        G.TextBoxSuffixe.Text = "-"
+        G.GetType().GetMethod("Button1_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(G, {G, EventArgs.Empty})
+        Assert.Equal(6, T.DataGridViewCode.RowCount)
+        Assert.Equal("A007-", T.DataGridViewCode.Rows(0).Cells("Code").Value)
+        Assert.Equal("A012-", T.DataGridViewCode.Rows(5).Cells("Code").Value)
+        Assert.Equal("EAN 128", T.DataGridViewCode.Rows(5).Cells("Type").Value)
+    End Sub
+
+    <Fact>
+    Public Sub SerieLimiteeA15LignesEnEssai()
+        Dim G As New Barcode.GenererSerie
+        G.TextBoxDe.Text = "1"
+        G.TextBoxA.Text = "20"
+        Dim Touches As New Clavier("key Tab Return")
+        G.GetType().GetMethod("Button1_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(G, {G, EventArgs.Empty})
+        Assert.Equal(15, T.DataGridViewCode.RowCount)
+    End Sub
+
+    <Fact>
+    Public Sub AjoutEtDuplicationLimitesA15LignesEnEssai()
+        T.Show()
+        For i As Integer = 1 To 15
+            T.DataGridViewCode.Rows.Add("EAN 13", i.ToString)
+        Next
+        Dim Touches As New Clavier("key Tab Return", "key Tab Return")
+        T.BindingNavigatorAddNewItem.PerformClick()
+        T.ToolStripButton4.PerformClick()
+        Assert.Equal(15, T.DataGridViewCode.RowCount)
+    End Sub
+
+End Class
