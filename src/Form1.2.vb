@@ -873,37 +873,24 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>
-    ''' Check digit of a 7-digit EAN 8 code, as text: digits 7, 5, 3 and 1 weigh 3.
+    ''' Check digit of an EAN code, as text: from the last digit leftwards the weights are 3, 1, 3...
     ''' </summary>
-    Public Function CleDeControleEAN8(ByVal chaine As String) As String
+    Private Function CleDeControleEAN(ByVal chaine As String) As String
         Dim i As Integer, T As Integer
 
-        For i = 7 To 1 Step -2
-            T = T + Val(Mid$(chaine, i, 1))
-        Next i
-        T = T * 3
-        For i = 6 To 1 Step -2
-            T = T + Val(Mid$(chaine, i, 1))
+        For i = Len(chaine) To 1 Step -1
+            T = T + Val(Mid$(chaine, i, 1)) * If((Len(chaine) - i) Mod 2 = 0, 3, 1)
         Next i
 
-        CleDeControleEAN8 = ((10 - (T Mod 10)) Mod 10).ToString
+        CleDeControleEAN = ((10 - (T Mod 10)) Mod 10).ToString
     End Function
 
-    ''' <summary>
-    ''' Check digit of a 12-digit EAN 13 code, as text: even positions weigh 3.
-    ''' </summary>
+    Public Function CleDeControleEAN8(ByVal chaine As String) As String
+        CleDeControleEAN8 = CleDeControleEAN(chaine)
+    End Function
+
     Public Function CleDeControleEAN13(ByVal chaine As String) As String
-        Dim i As Integer, T As Integer
-
-        For i = 12 To 2 Step -2
-            T = T + Val(Mid$(chaine, i, 1))
-        Next i
-        T = T * 3
-        For i = 11 To 1 Step -2
-            T = T + Val(Mid$(chaine, i, 1))
-        Next i
-
-        CleDeControleEAN13 = ((10 - (T Mod 10)) Mod 10).ToString
+        CleDeControleEAN13 = CleDeControleEAN(chaine)
     End Function
 
     ''' <summary>
