@@ -784,7 +784,7 @@ Partial Public Class Form1
     ''' the font-encoded string.
     ''' </summary>
     Public Function EAN8(ByVal chaine As String) As String
-        Dim i As Integer, T As Integer, code As String
+        Dim i As Integer, code As String
 
         EAN8 = ""
         If Len(chaine) <> 7 Then Exit Function
@@ -796,16 +796,7 @@ Partial Public Class Form1
 
         ' Digits 7, 5, 3 and 1 are weighted 3, and digits 6, 4 and 2 are weighted 1. For
         ' "1234567", 16 × 3 + 12 = 60, so the check digit is 0, giving "12345670".
-        For i = 7 To 1 Step -2
-            T = T + Val(Mid$(chaine, i, 1))
-        Next i
-        T = T * 3
-
-        For i = 6 To 1 Step -2
-            T = T + Val(Mid$(chaine, i, 1))
-        Next i
-
-        chaine = chaine & ((10 - (T Mod 10)) Mod 10)
+        chaine = chaine & CleDeControleEAN8(chaine)
         '‘:’ pour entamer la chaîne de codes ;
         '‘A’ correspondant à 41h pour un EAN8 ;
         '‘*’ pour terminer la chaîne « dure » des codes ;

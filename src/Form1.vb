@@ -222,12 +222,14 @@ Partial Public Class Form1
         ListNbCodeBarres.Value = Math.Max(ListNbCodeBarres.Minimum, Math.Min(ListNbCodeBarres.Maximum, NBCODE_BARRES))
 
         ' A title or comment kept at closing comes back with its box ticked.
-        If GetSetting("gxname", "nor", "MTI", "") <> "" Then
-            TxtTitre.Text = GetSetting("gxname", "nor", "MTI", "")
+        Dim titre As String = GetSetting("gxname", "nor", "MTI", "")
+        Dim commentaire As String = GetSetting("gxname", "nor", "MCO", "")
+        If titre <> "" Then
+            TxtTitre.Text = titre
             CheckBox1.Checked = True
         End If
-        If GetSetting("gxname", "nor", "MCO", "") <> "" Then
-            TxtCommentaire.Text = GetSetting("gxname", "nor", "MCO", "")
+        If commentaire <> "" Then
+            TxtCommentaire.Text = commentaire
             CheckBox2.Checked = True
         End If
     End Sub

@@ -33,7 +33,7 @@ Public Class MiseAjour
     ''' <summary>
     ''' Writes the answer to the request into Destination, moving the progress bar as it goes.
     ''' </summary>
-    Public Sub Enregistrer(ByVal etat As RequestState, ByVal ar As IAsyncResult)
+    Private Sub Enregistrer(ByVal etat As RequestState, ByVal ar As IAsyncResult)
         Using reponse As WebResponse = etat.Request.EndGetResponse(ar)
             Using flux As Stream = reponse.GetResponseStream(), fichier As FileStream = File.Create(Destination)
                 Dim tampon(8191) As Byte

@@ -32,11 +32,9 @@ Namespace OpenOffice
                 LireOds(Chemin)
             Else
                 Dim Classeur As New Excel.Workbook(Chemin)
-                Dim n As Integer = 1
-                Do
+                For n As Integer = 1 To Classeur.Nombre
                     Feuilles.Add(New Feuille(Classeur.Worksheets(n)))
-                    n += 1
-                Loop While n <= Classeur.Nombre
+                Next
             End If
         End Sub
 
