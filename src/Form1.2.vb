@@ -773,7 +773,9 @@ Partial Public Class Form1
         Dim pd As New PrintDialog
         pd.Document = pDoc
 
-        ' Print raises PrintPage once per page until HasMorePages is false.
+        ' Print raises PrintPage once per page until HasMorePages is false; a preview leaves its
+        ' own controller on pDoc, so the printer's is set again first.
+        pDoc.PrintController = New StandardPrintController()
         pDoc.Print()
 
     End Sub

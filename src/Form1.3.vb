@@ -486,7 +486,11 @@ Partial Public Class Form1
     ''' </summary>
     Sub LancerPageWeb3(ByVal url As String)
         Try
-            Process.Start(url)
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                Process.Start("xdg-open", url)
+            Else
+                Process.Start(url)
+            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "Barcode Express")
         End Try
@@ -526,6 +530,8 @@ Partial Public Class Form1
         If RichTextBox1.Text.Length < 2 Then MsgBox("No barcode to print", MsgBoxStyle.Information, "Barcode Express") : Exit Sub
         If STATUTLICENCE = 2 Then Order_Proposition.ShowDialog() : Exit Sub
         If secondniveau(15) = False Then Exit Sub
+        ' Reading Value takes in a count typed into its box and not yet confirmed.
+        NBCODE_BARRES = ListNbCodeBarres.Value
         II = 0
         XX = 0
 
@@ -576,6 +582,8 @@ Partial Public Class Form1
         If RichTextBox1.Text.Length < 2 Then MsgBox("No barcode to print", MsgBoxStyle.Information, "Barcode Express") : Exit Sub
         If STATUTLICENCE = 2 Then Order_Proposition.ShowDialog() : Exit Sub
         If secondniveau(15) = False Then Exit Sub
+        ' Reading Value takes in a count typed into its box and not yet confirmed.
+        NBCODE_BARRES = ListNbCodeBarres.Value
         II = 0
         XX = 0
         Imprimer()
@@ -609,7 +617,7 @@ Partial Public Class Form1
     ''' Rnd is seeded by Randomize. 10 * Rnd() lies in [0, 10), so each Floor gives one digit from 0
     ''' to 9.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCodeAleatoire.Click
+    Friend Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCodeAleatoire.Click
         'création d'un code barre aléatoire
         Randomize()
         Dim strrandom As String
@@ -644,7 +652,7 @@ Partial Public Class Form1
                 strrandom &= CInt(Math.Floor(10 * Rnd())) + 0
             Next
             Combo_Code.Text = strrandom
-            ButtonValider.PerformClick()
+            creerCodebarre()
         End If
     End Sub
 
@@ -660,8 +668,10 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ListNbCodeBarres_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListNbCodeBarres.LostFocus
-        ' The count is stored only when the control loses focus.
+    Private Sub ListNbCodeBarres_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListNbCodeBarres.LostFocus, ListNbCodeBarres.ValueChanged
+        ' The count is stored whenever the box changes; the designer's value, set before the
+        ' window exists, must not replace the saved count.
+        If Not Created Then Exit Sub
         NBCODE_BARRES = ListNbCodeBarres.Value
         SaveSetting("gxname", "nor", "NBCB", Trim(NBCODE_BARRES.ToString))
 

@@ -6,6 +6,12 @@ Partial Public Class Reglages
 
         DEMARRAGE = True
 
+        ' Each opening shows the selected tab's page alone: under Mono, the page shown at the
+        ' last closing stays in front of a tab selected while the dialog was closed.
+        For Each Page As TabPage In TabControl1.TabPages
+            If Page IsNot TabControl1.SelectedTab Then Page.Hide()
+        Next
+
         ToolTip1.IsBalloon = True
 
         ToolTip1.UseAnimation = True
@@ -390,7 +396,7 @@ Partial Public Class Reglages
             BlancCode = True
             ' Random codes are drawn until the code text is shorter than 15 characters.
             Do
-                Form1.ButtonCodeAleatoire.PerformClick()
+                Form1.Button1_Click(Form1.ButtonCodeAleatoire, EventArgs.Empty)
             Loop Until Form1.Combo_Code.Text.Length < 15
         End If
 
@@ -404,8 +410,8 @@ Partial Public Class Reglages
             Form1.TxtCommentaire.Text = "Comment"
         End If
 
-        ' Clicks Form1.Button2 while the placeholders are in place.
-        Form1.Button2.PerformClick()
+        ' Previews while the placeholders are in place.
+        Form1.Apercu()
         Form1.Combo_Code.Text = NomTmp
 
         ' The flags make sure only the fields that were empty get cleared again, so text typed by

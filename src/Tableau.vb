@@ -576,6 +576,7 @@ Public Class Tableau
         End With
         pd = New System.Windows.Forms.PrintDialog
         pd.Document = pDoc
+        pDoc.PrintController = New System.Drawing.Printing.StandardPrintController()
         pDoc.Print()
     End Sub
 
@@ -616,6 +617,9 @@ Public Class Tableau
     End Sub
 
     Private Sub Tableau_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono makes the form's BindingContext when a Type cell is first edited, and rebinding the
+        ' grid then ends that edit with the cell emptied and the first row current; it is made here.
+        BindingContext = New BindingContext()
         ToolTip1.IsBalloon = True
         ToolTip1.UseAnimation = True
         ToolTip1.AutoPopDelay = 9000

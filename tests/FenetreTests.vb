@@ -57,4 +57,21 @@ Public Class FenetreTests
         Assert.False(e.Handled)
     End Sub
 
+    <Fact>
+    Public Sub AchatOuvreLaPageDeCommande()
+        Dim Journal As String = IO.Path.Combine(IO.Path.GetTempPath(), "navigateur.log")
+        Dim Navigateur As String = IO.Path.Combine(IO.Path.GetTempPath(), "navigateur.sh")
+        IO.File.Delete(Journal)
+        IO.File.WriteAllText(Navigateur, "#!/bin/sh" & vbLf & "echo ""$1"" > " & Journal & ".tmp && mv " & Journal & ".tmp " & Journal & vbLf)
+        Process.Start("chmod", "+x " & Navigateur).WaitForExit()
+        Environment.SetEnvironmentVariable("BROWSER", Navigateur)
+        Dim F As New Barcode.Form1
+        F.VersionComplèteToolStripMenuItem.PerformClick()
+        For i As Integer = 1 To 100
+            If IO.File.Exists(Journal) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal("https://www.barcode-vendor.example/BarcodeExpress.html", IO.File.ReadAllText(Journal).Trim())
+    End Sub
+
 End Class

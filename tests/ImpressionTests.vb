@@ -11,6 +11,48 @@ Public Class ImpressionTests
         Return Apercu.GetPreviewPageInfo().Length
     End Function
 
+    Private Shared Function Travaux() As Integer
+        Dim Lpstat As Process = Process.Start(New ProcessStartInfo("lpstat", "-W all -o") With {.RedirectStandardOutput = True, .UseShellExecute = False})
+        Dim Liste As String = Lpstat.StandardOutput.ReadToEnd()
+        Lpstat.WaitForExit()
+        Return Liste.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+    End Function
+
+    Private Shared Function AvecCode(ByVal F As Barcode.Form1) As Barcode.Form1
+        F.GetType().GetMethod("Init_Reglages", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, Nothing)
+        F.RadioButtonEAN13.Checked = True
+        F.Combo_Code.Text = "123456789012"
+        Return F
+    End Function
+
+    <Fact>
+    Public Sub ImpressionApresApercuAtteintLImprimante()
+        Dim F As Barcode.Form1 = AvecCode(Barcode.My.MyProject.Forms.Form1)
+        Dim T As Barcode.Tableau = F.FrmTableau
+        T.DataGridViewCode.Rows.Add("EAN 13", "123456789012", "", "", "1")
+        Dim Avant As Integer = Travaux()
+        Pages(F, 1)
+        F.impression()
+        T.pDoc.PrintController = New PreviewPrintController
+        T.pDoc.Print()
+        T.Show()
+        T.Button6.PerformClick()
+        Assert.Equal(Avant + 2, Travaux())
+    End Sub
+
+    <Fact>
+    Public Sub LeNombreDeLaCaseEstCeluiImprime()
+        SaveSetting("gxname", "nor", "NBCB", "33")
+        Dim F As Barcode.Form1 = AvecCode(New Barcode.Form1)
+        F.Show()
+        F.ListNbCodeBarres.UpButton()
+        Assert.Equal(34, F.NBCODE_BARRES)
+        F.ListNbCodeBarres.Controls.OfType(Of TextBox)().First().Text = "7"
+        F.impression()
+        Assert.Equal(7, F.NBCODE_BARRES)
+        F.Hide()
+    End Sub
+
     <Fact>
     Public Sub ColonnesEtLignesSelonLaPage()
         Dim F As New Barcode.Form1

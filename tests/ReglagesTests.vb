@@ -45,4 +45,23 @@ Public Class ReglagesTests
         Assert.False(F.CADRE_AUTOUR = "1")
     End Sub
 
+    <Fact>
+    Public Sub ApercuDuReglageAvecUnCodeAuHasard()
+        Dim F As Barcode.Form1 = Barcode.My.MyProject.Forms.Form1
+        F.RadioButtonCode128.Checked = True
+        F.Combo_Code.Text = "AB"
+        F.RichTextBox1.Text = ""
+        Dim Dessine As String = Nothing
+        AddHandler F.pPreview.Shown, Sub()
+                                         Dessine = F.RichTextBox1.Text
+                                         F.pPreview.Close()
+                                     End Sub
+        Dim R As New Barcode.Reglages
+        Appeler(R, "Reglages_Load", R, EventArgs.Empty)
+        Appeler(R, "Button3_Click_2", R, EventArgs.Empty)
+        Assert.True(Dessine.Length > 1)
+        Assert.Equal("AB", F.Combo_Code.Text)
+        Assert.Equal("", F.RichTextBox1.Text)
+    End Sub
+
 End Class

@@ -74,6 +74,20 @@ Public Class TableauTests
     End Sub
 
     <Fact>
+    Public Sub AjoutCopieLeTypeDeLaLigneDuDessus()
+        T.Show()
+        T.TYPECODECOURANT = "EAN 8"
+        For i As Integer = 1 To 3
+            T.BindingNavigatorAddNewItem.PerformClick()
+        Next
+        T.DataGridViewCode.EndEdit()
+        For i As Integer = 0 To 2
+            Assert.Equal("EAN 8", T.DataGridViewCode.Rows(i).Cells("Type").Value)
+        Next
+        Assert.Equal(2, T.DataGridViewCode.CurrentCell.RowIndex)
+    End Sub
+
+    <Fact>
     Public Sub AjoutEtDuplicationLimitesA15LignesEnEssai()
         T.Show()
         For i As Integer = 1 To 15
