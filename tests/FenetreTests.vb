@@ -58,6 +58,101 @@ Public Class FenetreTests
     End Sub
 
     <Fact>
+    Public Sub CodeAuHasardDuTypeChoisiEtDessine()
+        Dim F As New Barcode.Form1
+        F.RadioButtonEAN8.Checked = True
+        F.Button1_Click(F.ButtonCodeAleatoire, EventArgs.Empty)
+        Assert.Matches("^[0-9]{7}$", F.Combo_Code.Text)
+        Assert.Equal(F.EAN8(F.Combo_Code.Text), F.RichTextBox1.Text)
+        F.RadioButtonCode128.Checked = True
+        F.Button1_Click(F.ButtonCodeAleatoire, EventArgs.Empty)
+        Assert.Matches("^[0-9]{2,39}$", F.Combo_Code.Text)
+        Assert.Equal(F.Code128(F.Combo_Code.Text), F.RichTextBox1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub EffacerGardeLeTitreCoche()
+        Dim F As New Barcode.Form1
+        F.Combo_Code.Text = "123456789012"
+        F.TxtTitre.Text = "Titre gardé"
+        F.TxtCommentaire.Text = "Commentaire"
+        F.CheckBox1.Checked = True
+        F.EffacerToolStripMenuItem.PerformClick()
+        Assert.Equal("", F.Combo_Code.Text)
+        Assert.Equal("", F.RichTextBox1.Text)
+        Assert.Equal("Titre gardé", F.TxtTitre.Text)
+        Assert.Equal("", F.TxtCommentaire.Text)
+    End Sub
+
+    <Fact>
+    Public Sub FichierCbaEnregistreRouvertEtAutreTypeRefuse()
+        Dim F As New Barcode.Form1
+        F.RadioButtonEAN8.Checked = True
+        F.Combo_Code.Text = "7654321"
+        F.TxtTitre.Text = "Titre"
+        F.TxtCommentaire.Text = "Commentaire"
+        Dim Chemin As String = IO.Path.Combine(IO.Path.GetTempPath(), "code-test.cba")
+        IO.File.Delete(Chemin)
+        Dim Touches As New Clavier("type " & Chemin, "key Return")
+        F.EnregistrerLaCourseToolStripMenuItem.PerformClick()
+        F.RadioButtonCode128.Checked = True
+        F.EffacerToolStripMenuItem.PerformClick()
+        Touches = New Clavier("type " & Chemin, "key Return")
+        F.OuvrirUneCourseToolStripMenuItem.PerformClick()
+        Assert.True(F.RadioButtonEAN8.Checked)
+        Assert.Equal("7654321", F.Combo_Code.Text)
+        Assert.Equal("Titre", F.TxtTitre.Text)
+        Assert.Equal("Commentaire", F.TxtCommentaire.Text)
+        IO.File.WriteAllText(Chemin, "QR|7654321|Autre|Autre" & vbLf)
+        Touches = New Clavier("type " & Chemin, "key Return", "key Return")
+        F.OuvrirUneCourseToolStripMenuItem.PerformClick()
+        Assert.Equal("Titre", F.TxtTitre.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ImageEnregistreeAuFormatEtALaResolutionChoisis()
+        Dim F As Barcode.Form1 = Barcode.My.MyProject.Forms.Form1
+        F.RadioButtonEAN13.Checked = True
+        F.Combo_Code.Text = "200000000001"
+        Dim E As New Barcode.Exporter_Image
+        E.ComboFormat.Text = "bmp"
+        E.NumericUpDownDPI.Value = 192
+        E.CheckBoxOuvrirDossier.Checked = False
+        Dim Chemin As String = IO.Path.Combine(IO.Path.GetTempPath(), "image-test.bmp")
+        IO.File.Delete(Chemin)
+        Dim Touches As New Clavier("type " & Chemin, "key Return", "key Return")
+        E.GetType().GetMethod("Button1_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(E, {E, EventArgs.Empty})
+        Using Image As New Drawing.Bitmap(Chemin)
+            Assert.Equal(Drawing.Imaging.ImageFormat.Bmp.Guid, Image.RawFormat.Guid)
+            Assert.Equal(F.RichTextBox1.Width * 2, Image.Width)
+            Assert.Equal(F.RichTextBox1.Height * 2, Image.Height)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CopierMetLeCodeBarreDansLePressePapiers()
+        Dim F As New Barcode.Form1
+        F.RadioButtonEAN13.Checked = True
+        F.Combo_Code.Text = "123456789012"
+        F.ToolStripMenuItem1.PerformClick()
+        Assert.Equal(F.EAN13("123456789012"), Clipboard.GetText())
+    End Sub
+
+    <Fact>
+    Public Sub EnregistrementRefuseUnMauvaisCode()
+        Dim F As Barcode.Form1 = Barcode.My.MyProject.Forms.Form1
+        Appeler(F, "Form1_Load", EventArgs.Empty)
+        Dim D As New Barcode.deve
+        D.GetType().GetMethod("deve_Load", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(D, {D, EventArgs.Empty})
+        Assert.Matches("^[0-9]+A$", D.Cle1.Text)
+        D.cle2.Text = "123456"
+        Dim Touches As New Clavier("key Return")
+        D.GetType().GetMethod("Command1_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(D, {D, EventArgs.Empty})
+        Assert.Equal(0, F.STATUTLICENCE)
+        Assert.Contains("Trial", F.Text)
+    End Sub
+
+    <Fact>
     Public Sub AchatOuvreLaPageDeCommande()
         Dim Journal As String = IO.Path.Combine(IO.Path.GetTempPath(), "navigateur.log")
         Dim Navigateur As String = IO.Path.Combine(IO.Path.GetTempPath(), "navigateur.sh")

@@ -18,8 +18,13 @@ Public Class ImpressionTests
         Return Liste.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
     End Function
 
-    Private Shared Function AvecCode(ByVal F As Barcode.Form1) As Barcode.Form1
+    Private Shared Function Reglee(ByVal F As Barcode.Form1) As Barcode.Form1
         F.GetType().GetMethod("Init_Reglages", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, Nothing)
+        Return F
+    End Function
+
+    Private Shared Function AvecCode() As Barcode.Form1
+        Dim F As Barcode.Form1 = Reglee(New Barcode.Form1)
         F.RadioButtonEAN13.Checked = True
         F.Combo_Code.Text = "123456789012"
         Return F
@@ -27,8 +32,8 @@ Public Class ImpressionTests
 
     <Fact>
     Public Sub ImpressionApresApercuAtteintLImprimante()
-        Dim F As Barcode.Form1 = AvecCode(Barcode.My.MyProject.Forms.Form1)
-        Dim T As Barcode.Tableau = F.FrmTableau
+        Dim F As Barcode.Form1 = AvecCode()
+        Dim T As Barcode.Tableau = Reglee(Barcode.My.MyProject.Forms.Form1).FrmTableau
         T.DataGridViewCode.Rows.Add("EAN 13", "123456789012", "", "", "1")
         Dim Avant As Integer = Travaux()
         Pages(F, 1)
@@ -43,7 +48,7 @@ Public Class ImpressionTests
     <Fact>
     Public Sub LeNombreDeLaCaseEstCeluiImprime()
         SaveSetting("gxname", "nor", "NBCB", "33")
-        Dim F As Barcode.Form1 = AvecCode(New Barcode.Form1)
+        Dim F As Barcode.Form1 = AvecCode()
         F.Show()
         F.ListNbCodeBarres.UpButton()
         Assert.Equal(34, F.NBCODE_BARRES)
@@ -77,10 +82,7 @@ Public Class ImpressionTests
 
     <Fact>
     Public Sub SautsDePageSansPageBlanche()
-        Dim F As New Barcode.Form1
-        F.GetType().GetMethod("Init_Reglages", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, Nothing)
-        F.RadioButtonEAN13.Checked = True
-        F.Combo_Code.Text = "123456789012"
+        Dim F As Barcode.Form1 = AvecCode()
         Dim ParPage As Integer = 0
         While Pages(F, ParPage + 1) = 1
             ParPage += 1

@@ -12,6 +12,17 @@ Public Class TableauTests
         T.DataGridViewCode.Rows.Clear()
     End Sub
 
+    Private Function Pages(ParamArray Nombres() As Integer) As Integer
+        T.DataGridViewCode.Rows.Clear()
+        For Each Nombre As Integer In Nombres
+            T.DataGridViewCode.Rows.Add("EAN 13", "123456789012", "", "", Nombre.ToString)
+        Next
+        Dim Apercu As New Drawing.Printing.PreviewPrintController
+        T.pDoc.PrintController = Apercu
+        T.pDoc.Print()
+        Return Apercu.GetPreviewPageInfo().Length
+    End Function
+
     Private Shared Function Donnee(ByVal Nom As String) As String
         Return Path.Combine(Path.GetDirectoryName(GetType(TableauTests).Assembly.Location), "data", Nom)
     End Function
@@ -71,6 +82,30 @@ Public Class TableauTests
         Dim Touches As New Clavier("key Tab Return")
         G.GetType().GetMethod("Button1_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(G, {G, EventArgs.Empty})
         Assert.Equal(15, T.DataGridViewCode.RowCount)
+    End Sub
+
+    <Fact>
+    Public Sub LigneChoisieAfficheeDansLaFenetre()
+        T.Show()
+        T.DataGridViewCode.Rows.Add("EAN 8", "7654321", "Titre 1", "", "1")
+        T.DataGridViewCode.Rows.Add("EAN 13", "300000000001", "Titre 2", "Commentaire 2", "1")
+        T.DataGridViewCode.CurrentCell = T.DataGridViewCode.Rows(1).Cells("Code")
+        T.Button2.PerformClick()
+        Assert.True(Principale.RadioButtonEAN13.Checked)
+        Assert.Equal("300000000001", Principale.Combo_Code.Text)
+        Assert.Equal(Principale.EAN13("300000000001"), Principale.RichTextBox1.Text)
+        Assert.Equal("Titre 2", Principale.TxtTitre.Text)
+        Assert.Equal("Commentaire 2", Principale.TxtCommentaire.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ApercuDeLaFeuilleSelonLesNombres()
+        Dim ParPage As Integer = 1
+        While Pages(ParPage + 1) = 1
+            ParPage += 1
+        End While
+        Assert.Equal(2, Pages(ParPage, 1))
+        Assert.Equal(3, Pages(ParPage, ParPage + 1))
     End Sub
 
     <Fact>
