@@ -3,12 +3,16 @@ Imports System.Reflection
 
 Public Class ImpressionTests
 
-    Private Shared Function Pages(ByVal F As Barcode.Form1, ByVal Copies As Integer) As Integer
+    Friend Shared Function Pages(ByVal Document As PrintDocument) As Integer
         Dim Apercu As New PreviewPrintController
-        F.NBCODE_BARRES = Copies
-        F.pDoc.PrintController = Apercu
-        F.pDoc.Print()
+        Document.PrintController = Apercu
+        Document.Print()
         Return Apercu.GetPreviewPageInfo().Length
+    End Function
+
+    Private Shared Function Pages(ByVal F As Barcode.Form1, ByVal Copies As Integer) As Integer
+        F.NBCODE_BARRES = Copies
+        Return Pages(F.pDoc)
     End Function
 
     Private Shared Function Travaux() As Integer
@@ -38,8 +42,7 @@ Public Class ImpressionTests
         Dim Avant As Integer = Travaux()
         Pages(F, 1)
         F.impression()
-        T.pDoc.PrintController = New PreviewPrintController
-        T.pDoc.Print()
+        Pages(T.pDoc)
         T.Show()
         T.Button6.PerformClick()
         Assert.Equal(Avant + 2, Travaux())

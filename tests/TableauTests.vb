@@ -17,10 +17,7 @@ Public Class TableauTests
         For Each Nombre As Integer In Nombres
             T.DataGridViewCode.Rows.Add("EAN 13", "123456789012", "", "", Nombre.ToString)
         Next
-        Dim Apercu As New Drawing.Printing.PreviewPrintController
-        T.pDoc.PrintController = Apercu
-        T.pDoc.Print()
-        Return Apercu.GetPreviewPageInfo().Length
+        Return ImpressionTests.Pages(T.pDoc)
     End Function
 
     Private Shared Function Donnee(ByVal Nom As String) As String
