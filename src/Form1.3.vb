@@ -4,7 +4,7 @@ Imports System.IO
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub Combo_Code_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Combo_Code.TextChanged
+    Friend Sub Combo_Code_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Combo_Code.TextChanged
         'on vérifie automatiquement le code avec le code de controle
         If RadioButtonEAN8.Checked And Combo_Code.Text.Length = 7 Then
             LabelCleControle.Text = CleDeControleEAN8(Combo_Code.Text)
@@ -377,6 +377,8 @@ Partial Public Class Form1
                 ' Setting the text fires TextChanged, which may already render an EAN code. The
                 ' explicit call below also covers the 128 types.
                 Combo_Code.Text = strl(1)
+                ' Mono raises no TextChanged when the text goes back to a recent code picked from the list before another code was typed.
+                If Environment.OSVersion.Platform = PlatformID.Unix Then Combo_Code_TextChanged(Combo_Code, EventArgs.Empty)
                 ' Mid clips the title and comment to the control limits.
                 TxtTitre.Text = Mid(strl(2), 1, TxtTitre.MaxLength)
                 TxtCommentaire.Text = Mid(strl(3), 1, TxtCommentaire.MaxLength)

@@ -958,6 +958,8 @@ Public Class Tableau
                     If TYPE_CODE = "EAN 13" And VALEUR.Length > 12 Then VALEUR = Mid(VALEUR, 1, 12)
 
                     Form1.Combo_Code.Text = VALEUR
+                    ' Mono raises no TextChanged when the text goes back to a recent code picked from the list before another code was typed.
+                    If Environment.OSVersion.Platform = PlatformID.Unix Then Form1.Combo_Code_TextChanged(Form1.Combo_Code, EventArgs.Empty)
                 End If
 
 

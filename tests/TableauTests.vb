@@ -95,6 +95,29 @@ Public Class TableauTests
         Assert.Equal("Commentaire 2", Principale.TxtCommentaire.Text)
     End Sub
 
+    <Theory>
+    <InlineData("400638133393", "1", "590123412345", False)>
+    <InlineData("400638133386", "3", "871234567890", True)>
+    Public Sub CodeReprisApresUnAutreAfficheSaCle(ByVal Repris As String, ByVal Cle As String, ByVal Tape As String, ByVal ParFichier As Boolean)
+        Principale.RadioButtonEAN13.Checked = True
+        Principale.Combo_Code.Text = Repris
+        Principale.Combo_Code.Text = "978020137962"
+        Principale.Combo_Code.SelectedItem = Repris
+        Principale.Combo_Code.Text = Tape
+        If ParFichier Then
+            Dim Chemin As String = Path.Combine(Path.GetTempPath(), "repris.cba")
+            File.WriteAllText(Chemin, "EAN13|" & Repris & "|Premier|" & vbCrLf)
+            Dim Touches As New Clavier("type " & Chemin, "key Return")
+            Principale.OuvrirUneCourseToolStripMenuItem.PerformClick()
+        Else
+            T.Show()
+            T.DataGridViewCode.Rows.Add("EAN 13", Repris, "Premier", "", "1")
+            T.Button2.PerformClick()
+        End If
+        Assert.Equal(Cle, Principale.LabelCleControle.Text)
+        Assert.Equal(Principale.EAN13(Repris), Principale.RichTextBox1.Text)
+    End Sub
+
     <Fact>
     Public Sub ApercuDeLaFeuilleSelonLesNombres()
         Dim ParPage As Integer = 1
