@@ -112,6 +112,7 @@ Public Class Exporter_Image
                         img.Save(fdscfd, System.Drawing.Imaging.ImageFormat.Tiff)
 
                 End Select
+                grap.Dispose() : img.Dispose() : typo.Dispose() : TheBrush.Dispose() : TheBrush_B.Dispose()
 
                 SaveSetting("gxname", "nor", "FIM", format)
                 SaveSetting("gxname", "nor", "RESI", Trim(reso.ToString))

@@ -529,6 +529,7 @@ Partial Public Class Form1
 
                 e.Graphics.TextRenderingHint = TextRenderingHint.AntiAlias
                 e.Graphics.DrawString(TITRE, FontTitre, rMyBrushCODEBARRETITLE, rLayoutTitleRectangle, pSf)
+                FontTitre.Dispose()
                 ' Truncated to Integer, so 14 × 1.3 = 18.2 gives 18. calcul_Pas_y reserves the
                 ' same 14 × factor for the title.
                 espacecomm1 = 14 * CoefCadreTitreY
@@ -552,6 +553,7 @@ Partial Public Class Form1
                 Dim rLayoutTitleRectangle As New RectangleF()
                 rLayoutTitleRectangle = New RectangleF(X_Actuel + Me.DECALAGE_HORIZONTAL, Y_Actuel + espacecomm1 + FontHeightBarre, LargeurCadre, 100)
                 e.Graphics.DrawString(CODEDESSOUS, FontCodeBarreLisible, rMyBrushCODEBARRE, rLayoutTitleRectangle, pSf)
+                FontCodeBarreLisible.Dispose()
                 ' This is the same 2 + FontSizeComm that calcul_Pas_y adds for the readable text.
                 espacecomm2 = 2 + FontSizeComm
             End If
@@ -579,6 +581,7 @@ Partial Public Class Form1
                     New RectangleF(X_Actuel + Me.DECALAGE_HORIZONTAL, (Y_Actuel + FontHeightBarre + espacecomm1 + espacecomm3 + espacecomm2), LargeurCadre, _
                                    100)
                 e.Graphics.DrawString(TexteCommentaire, FontCommentaire, rMyBrushCODEBARRECOMMENTAIRE, rLayoutCommentRectangle, pSf)
+                FontCommentaire.Dispose()
 
 
             End If
@@ -613,6 +616,7 @@ Partial Public Class Form1
             If XX > NB_PAGES - 1 And II < NB_CODES_BARRES_A_IMPRIMER Then
                 e.HasMorePages = True
                 XX = 0
+                rMyBrushCODEBARRE.Dispose() : rMyBrushCODEBARRETITLE.Dispose() : rMyBrushCODEBARRECOMMENTAIRE.Dispose() : rPen.Dispose()
                 Exit Sub
             End If
             iCol = iCol + 1
@@ -622,6 +626,7 @@ Partial Public Class Form1
         e.HasMorePages = False
         II = 0
         XX = 0
+        rMyBrushCODEBARRE.Dispose() : rMyBrushCODEBARRETITLE.Dispose() : rMyBrushCODEBARRECOMMENTAIRE.Dispose() : rPen.Dispose()
 
 
     End Sub

@@ -121,7 +121,7 @@ Partial Public Class Form1
                     Taille = 50 : fonttaille = 12 : TextBox_CodeDessous.Top = RichTextBox1.Top + 70
                 Case 19 To 25
                     Taille = 40 : fonttaille = 10 : TextBox_CodeDessous.Top = RichTextBox1.Top + 50
-                Case 26 To 100
+                Case Is > 25
                     Taille = 34 : fonttaille = 9 : TextBox_CodeDessous.Top = RichTextBox1.Top + 40
             End Select
             TextBox_CodeDessous.Font = New Font("Tahoma", fonttaille)
@@ -150,7 +150,7 @@ Partial Public Class Form1
                     Taille = 50 : fonttaille = 12 : TextBox_CodeDessous.Top = RichTextBox1.Top + 70
                 Case 19 To 25
                     Taille = 40 : fonttaille = 10 : TextBox_CodeDessous.Top = RichTextBox1.Top + 50
-                Case 26 To 100
+                Case Is > 25
                     Taille = 34 : fonttaille = 9 : TextBox_CodeDessous.Top = RichTextBox1.Top + 40
             End Select
             TextBox_CodeDessous.Font = New Font("Tahoma", fonttaille)
@@ -385,7 +385,9 @@ Partial Public Class Form1
                 creerCodebarre()
                 OpenFileDialog1.Dispose()
             Catch ex As Exception
+                MsgBox("incorrect file", MsgBoxStyle.Information, "Barcode Express")
             Finally
+                FileClose(1)
                 OpenFileDialog1.Dispose()
             End Try
         End If

@@ -666,9 +666,8 @@ Partial Public Class Reglages
             ' again before the page size is assigned.
             DEMARRAGE = True
 
-            ' CBool accepts "True", "False" or a number. Other text raises an exception that this
-            ' method does not catch.
-            Dim champ15 As Boolean = Stream.ReadLine()
+            ' Only "True" selects inches; a missing line, as in an older file, keeps cm.
+            Dim champ15 As Boolean = (Stream.ReadLine() = "True")
 
             'Unite (dépend unité 'inches' ou 'cm')
             If champ15 = True Then

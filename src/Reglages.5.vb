@@ -67,6 +67,9 @@ Partial Public Class Reglages
     Private Sub RdButton_3x4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RdButton_3x4_A5.CheckedChanged
         Me.ButtonAppliquerReglages.Enabled = True
         If Me.RdButton_3x4_A5.Checked Then
+            Me.RdButton_3x4_A5.Font = New System.Drawing.Font(Me.RdButton_3x4_A5.Font, FontStyle.Bold)
+        Else
+            Me.RdButton_3x4_A5.Font = New System.Drawing.Font(Me.RdButton_3x4_A5.Font, FontStyle.Regular)
         End If
     End Sub
 

@@ -416,7 +416,7 @@ Public Class Tableau
 
 
             Catch ex As Exception
-
+                NOMBRECODES = 0
             End Try
 
 
@@ -461,6 +461,7 @@ Public Class Tableau
                     Dim fragment_titre As New RectangleF(xparapport + Barcode.Form1.DECALAGE_HORIZONTAL, yparapport + 2, largeur, 100)
                     e.Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
                     e.Graphics.DrawString(Titre, fpixel, couleur_titre, fragment_titre, drawFormat)
+                    fpixel.Dispose()
                     marge_AUDESSUS_TITRE = (intervalletitre * 14)
                 End If
 
@@ -478,6 +479,7 @@ Public Class Tableau
                     Dim FONTPOLICE_CODE_TEXTE As New Font("Arial", FONTSIZE_TITRE, FontStyle.Regular)
                     Dim r As New RectangleF(xparapport + Barcode.Form1.DECALAGE_HORIZONTAL, yparapport + MYHEIGHT + marge_AUDESSUS_TITRE, largeur, 100)
                     e.Graphics.DrawString(CodeTexte, FONTPOLICE_CODE_TEXTE, couleur_code, r, drawFormat)
+                    FONTPOLICE_CODE_TEXTE.Dispose()
                     marge_ENDESSOUS_code_barre = DECALAGEOCR + DECCOM
                     '*****************************************************************
                 End If
@@ -494,6 +496,7 @@ Public Class Tableau
                     Dim fontCommentaire As New Font(Barcode.Form1.FONT_COMMENTAIRE, M_TITRE, FontStyle.Regular)
                     Dim fragmentCommentaire As New RectangleF(xparapport + Barcode.Form1.DECALAGE_HORIZONTAL, yparapport + MYHEIGHT + marge_AUDESSUS_TITRE + marge_AUDESSUS_COM + marge_ENDESSOUS_code_barre, largeur, 100)
                     e.Graphics.DrawString(Commentaire, fontCommentaire, couleur_commentaire, fragmentCommentaire, drawFormat)
+                    fontCommentaire.Dispose()
                 End If
 
 
@@ -523,6 +526,7 @@ Public Class Tableau
                     End If
                     e.HasMorePages = True
                     XX = 0
+                    couleur_code.Dispose() : couleur_titre.Dispose() : couleur_commentaire.Dispose() : penCadre.Dispose()
 
                     Exit Sub
                 End If
@@ -537,6 +541,7 @@ Public Class Tableau
         LIGNECOURANTE = 0
         II = 0
         XX = 0
+        couleur_code.Dispose() : couleur_titre.Dispose() : couleur_commentaire.Dispose() : penCadre.Dispose()
 
     End Sub
 
@@ -1041,7 +1046,7 @@ Public Class Tableau
             End If
             Try
                 'charger le fichier
-                GService = w.loadComponentFromURL("file:///" & FILENAME, "_blank", 0, line_values)
+                GService = w.loadComponentFromURL(New Uri(FILENAME).AbsoluteUri, "_blank", 0, line_values)
 
             Catch ex As Exception
                 MsgBox("Invalid file format", MsgBoxStyle.Information, "Barcode Express")
@@ -1055,7 +1060,7 @@ Public Class Tableau
 
             Catch ex As Exception
                 MsgBox("Invalid file format", MsgBoxStyle.Information, "Barcode Express")
-
+                GService.close(True)
                 Exit Sub
             End Try
 
@@ -1079,7 +1084,7 @@ Public Class Tableau
             If Not (COL_TYPE = 0 Or COL_CODE = 0) Then
 
                 Do
-                    chaine_code = Trim(oSheet.getcellbyposition(0, li - 1).String) & Trim(oSheet.getcellbyposition(1, li - 1).String)
+                    chaine_code = Trim(oSheet.getcellbyposition(COL_TYPE - 1, li - 1).String) & Trim(oSheet.getcellbyposition(COL_CODE - 1, li - 1).String)
 
                     If chaine_code = "" Then Exit Do 'on arrete d'enregistrer les données lorsque la ligne avalider est vide
 
@@ -1161,6 +1166,7 @@ Public Class Tableau
                 MsgBox("The array does not contain any columns." & vbNewLine & vbNewLine & "-The arraw must contain at least one column with the title Type or Code" & vbNewLine & vbNewLine & "-The header (column titles) must be located on the very first row, and on the first sheet of the file.", MsgBoxStyle.Information, "Barcode Express")
             End If
 
+            GService.close(True)
             If (li - 2 - lignesexclues) >= 0 Then MsgBox(Str(li - 2 - lignesexclues) & " rows successfully imported", MsgBoxStyle.Information, "Barcode Express")
 
         End If
@@ -1235,6 +1241,7 @@ Public Class Tableau
 
             Catch ex As Exception
                 MsgBox("Invalid file format (XLS excel file required)" & vbNewLine & "or Excel incorrectly installed (missing module)", MsgBoxStyle.Information, "Barcode Express")
+                xlapp.Quit()
                 Exit Sub
             End Try
 
@@ -1265,7 +1272,7 @@ Public Class Tableau
 
                 Do
 
-                    chaine_code = xlsheet.Cells(li, 1).value & xlsheet.Cells(li, 2).value
+                    chaine_code = xlsheet.Cells(li, COL_TYPE).value & xlsheet.Cells(li, COL_CODE).value
 
                     If chaine_code = "" Then Exit Do 'on arrete d'enregistrer les données lorsque la ligne avalider est vide
 
@@ -1348,6 +1355,7 @@ Public Class Tableau
             End If
 
             xlbooks.Close()
+            xlapp.Quit()
             xlapp = Nothing
 
             If (li - 2 - lignesexclues) >= 0 Then MsgBox(Str(li - 2 - lignesexclues) & " rows successfully imported", MsgBoxStyle.Information, "Barcode Express")

@@ -7,6 +7,9 @@ Namespace Excel
     Public Class Application
         Public Property Visible As Boolean
         Public ReadOnly Property Workbooks As New Workbooks
+
+        Public Sub Quit()
+        End Sub
     End Class
 
     Public Class Workbooks

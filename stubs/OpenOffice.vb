@@ -16,13 +16,13 @@ Namespace OpenOffice
 
     Public Class Desktop
         Public Function loadComponentFromURL(ByVal URL As String, ByVal Cadre As String, ByVal Options As Integer, ByVal Arguments As Object()) As Object
-            Return New Document(URL.Substring("file:///".Length))
+            Return New Document(New Uri(URL).LocalPath)
         End Function
     End Class
 
     ''' <summary>
     ''' The document stands for its own controller, frame, window and sheet list too: the import only
-    ''' hides it and takes its first sheet.
+    ''' hides it, takes its first sheet and closes it.
     ''' </summary>
     Public Class Document
         Private ReadOnly Feuilles As New List(Of Feuille)
@@ -67,6 +67,9 @@ Namespace OpenOffice
         End Property
 
         Public Sub setVisible(ByVal Visible As Boolean)
+        End Sub
+
+        Public Sub close(ByVal DeliverOwnership As Boolean)
         End Sub
 
         ''' <summary>

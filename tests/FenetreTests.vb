@@ -107,6 +107,13 @@ Public Class FenetreTests
         Touches = New Clavier("type " & Chemin, "key Return", "key Return")
         F.OuvrirUneCourseToolStripMenuItem.PerformClick()
         Assert.Equal("Titre", F.TxtTitre.Text)
+        IO.File.WriteAllText(Chemin, "")
+        Touches = New Clavier("type " & Chemin, "key Return", "key Return")
+        F.OuvrirUneCourseToolStripMenuItem.PerformClick()
+        IO.File.WriteAllText(Chemin, "EAN8|1234567|Suivant|" & vbLf)
+        Touches = New Clavier("type " & Chemin, "key Return")
+        F.OuvrirUneCourseToolStripMenuItem.PerformClick()
+        Assert.Equal("Suivant", F.TxtTitre.Text)
     End Sub
 
     <Fact>

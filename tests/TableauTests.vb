@@ -126,6 +126,9 @@ Public Class TableauTests
         End While
         Assert.Equal(2, Pages(ParPage, 1))
         Assert.Equal(3, Pages(ParPage, ParPage + 1))
+        Pages(ParPage - 1)
+        T.DataGridViewCode.Rows.Add("EAN 13")
+        Assert.Equal(1, ImpressionTests.Pages(T.pDoc))
     End Sub
 
     <Fact>
