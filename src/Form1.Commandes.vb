@@ -621,7 +621,7 @@ Partial Public Class Form1
     ''' Rnd is seeded by Randomize. 10 * Rnd() lies in [0, 10), so each Floor gives one digit from 0
     ''' to 9.
     ''' </summary>
-    Friend Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCodeAleatoire.Click
+    Friend Sub ButtonCodeAleatoire_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCodeAleatoire.Click
         'création d'un code barre aléatoire
         Randomize()
         Dim strrandom As String
@@ -660,7 +660,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ButtonImgSuiv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonValider.Click
+    Private Sub ButtonValider_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonValider.Click
         creerCodebarre()
 
     End Sub

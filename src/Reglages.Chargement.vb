@@ -348,7 +348,7 @@ Partial Public Class Reglages
     Private Sub TrackBarEspaceCommentaire_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPoliceTitre.Click
+    Private Sub ButtonPoliceTitre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPoliceTitre.Click
 
         ' Unlike Load, the preview below uses the full chosen size with no 30 pt cap.
         FontDialog1.Font = New Font(Form1.FONT_TITRE, Form1.FONT_SIZE_TITRE, FontStyle.Regular)
@@ -396,7 +396,7 @@ Partial Public Class Reglages
             BlancCode = True
             ' Random codes are drawn until the code text is shorter than 15 characters.
             Do
-                Form1.Button1_Click(Form1.ButtonCodeAleatoire, EventArgs.Empty)
+                Form1.ButtonCodeAleatoire_Click(Form1.ButtonCodeAleatoire, EventArgs.Empty)
             Loop Until Form1.Combo_Code.Text.Length < 15
         End If
 

@@ -8,7 +8,7 @@ Partial Public Class Reglages
     ''' layout (PLA) through SaveSetting. If no layout of the checked format is selected, only the
     ''' page size and FRMT change.
     ''' </summary>
-    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles ButtonAppliquerReglages.Click
+    Private Sub ButtonAppliquerReglages_Click(sender As System.Object, e As System.EventArgs) Handles ButtonAppliquerReglages.Click
 
         If (RadioButtonA4.Checked) Then
             SaveSetting("gxname", "nor", "FRMT", "A4")

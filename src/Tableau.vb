@@ -715,7 +715,7 @@ Public Class Tableau
         End If
     End Sub
 
-    Private Sub ToolStripSplitButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ouvrir.Click
+    Private Sub Ouvrir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ouvrir.Click
 
         Dim rep As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\BarcodeExpress\DataSheet"
         Dim EmplacementFichier As String = GetSetting("gxname", "nor", "CHTB", rep)
@@ -803,7 +803,7 @@ Public Class Tableau
 
     End Sub
 
-    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Enregistrer.Click
+    Private Sub Enregistrer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Enregistrer.Click
 
         If DataGridViewCode.RowCount = 0 Then
             MsgBox("No data to save", MsgBoxStyle.Information, "Barcode Express")
@@ -981,7 +981,7 @@ Public Class Tableau
         GenererSerie.ShowDialog()
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_ImportOpen_Office.Click
+    Private Sub Button_ImportOpen_Office_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_ImportOpen_Office.Click
         Dim line_values As Object()
         Dim TypeCodeEnCours As String
         Dim valeur_code As String = ""
@@ -1172,7 +1172,7 @@ Public Class Tableau
         End If
     End Sub
 
-    Private Sub Button4_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Import_Excel.Click
+    Private Sub Button_Import_Excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Import_Excel.Click
         Dim TypeCodeEnCours As String
         Dim valeur_code As String = ""
         Dim valeur_titre As String = ""

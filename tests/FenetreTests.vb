@@ -61,11 +61,11 @@ Public Class FenetreTests
     Public Sub CodeAuHasardDuTypeChoisiEtDessine()
         Dim F As New Barcode.Form1
         F.RadioButtonEAN8.Checked = True
-        F.Button1_Click(F.ButtonCodeAleatoire, EventArgs.Empty)
+        F.ButtonCodeAleatoire_Click(F.ButtonCodeAleatoire, EventArgs.Empty)
         Assert.Matches("^[0-9]{7}$", F.Combo_Code.Text)
         Assert.Equal(F.EAN8(F.Combo_Code.Text), F.RichTextBox1.Text)
         F.RadioButtonCode128.Checked = True
-        F.Button1_Click(F.ButtonCodeAleatoire, EventArgs.Empty)
+        F.ButtonCodeAleatoire_Click(F.ButtonCodeAleatoire, EventArgs.Empty)
         Assert.Matches("^[0-9]{2,39}$", F.Combo_Code.Text)
         Assert.Equal(F.Code128(F.Combo_Code.Text), F.RichTextBox1.Text)
     End Sub

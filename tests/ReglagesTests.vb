@@ -32,7 +32,7 @@ Public Class ReglagesTests
         R.RBcm.Checked = True
         R.RadioButtonA4.Checked = True
         R.RdButton_3x7_A4.Checked = True
-        Appeler(R, "Button5_Click", R, EventArgs.Empty)
+        Appeler(R, "ButtonAppliquerReglages_Click", R, EventArgs.Empty)
         Appeler(R, "Appliquer_Changements")
         Assert.Equal("3x7", GetSetting("gxname", "nor", "PLA", ""))
         Assert.Equal(21, Barcode.My.MyProject.Forms.Form1.NBCODE_BARRES)
