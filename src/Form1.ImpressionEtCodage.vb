@@ -145,7 +145,7 @@ Partial Public Class Form1
 
         Dim TITRE As String
         Dim TexteCommentaire As String
-        Dim PixelSamplesVertical As Integer
+        Dim DPIY_IMPRIMANTE As Integer
         Dim espace_bord_page_gauche As Integer = 10
 
 
@@ -156,13 +156,13 @@ Partial Public Class Form1
         TexteCommentaire = TxtCommentaire.Text
 
         'calcul de décalage par rapport aux médias
-        Dim radioMedia As IntPtr = e.Graphics.GetHdc()
-        PixelSamplesVertical = GetDeviceCaps(radioMedia, LOGPIXELSY)
+        Dim hdcIC As IntPtr = e.Graphics.GetHdc()
+        DPIY_IMPRIMANTE = GetDeviceCaps(hdcIC, LOGPIXELSY)
         ' Offset in device pixels divided by dots per inch, times 100, gives hundredths of an
         ' inch, the unit the printer Graphics draws in. For example, 50 px at 600 dpi gives 8.33.
         ' It is subtracted from Y_Ini to allow for the unprintable strip at the top.
-        Dim DeltaHdcMm As Single = (GetDeviceCaps(radioMedia, PHYSICALOFFSETY)) / PixelSamplesVertical * 100
-        e.Graphics.ReleaseHdc(radioMedia)
+        Dim DECALAGEY_IMPRIMANTE As Single = (GetDeviceCaps(hdcIC, PHYSICALOFFSETY)) / DPIY_IMPRIMANTE * 100
+        e.Graphics.ReleaseHdc(hdcIC)
 
         ' The placeholder texts are printed as empty.
         If TITRE = "Type a title here" Then TITRE = ""
@@ -225,9 +225,9 @@ Partial Public Class Form1
         Dim TailleCodeBarrepoints As Integer
         Dim DeftCodeBarre As Font
         Dim NBCOLONNESPOSSIBLES, NBCOLONNESApasser As Integer
-        Dim NB_PAGES As Integer
-        Dim Grid As New SizeF
-        Dim FontHeight As Single = 0
+        Dim NB_CADRES_PAR_PAGE As Integer
+        Dim TailleChaine As New SizeF
+        Dim LargeurMesuree As Single = 0
 
         Dim CoefCadreTitreY, CoefCadreCommentaireY As Single
         'définition du coefCadrey qui va être utilisé pour l'agrandissement du code barres
@@ -263,8 +263,8 @@ Partial Public Class Form1
                 ' Above 24 characters, the frame width comes from the measured width of the string
                 ' plus 20% instead of the fixed table value.
                 If LongueurCodeEtCle > 24 Then
-                    Grid = e.Graphics.MeasureString(CHAINE2, DeftCodeBarre)
-                    FontHeight = Grid.Width * 1.2
+                    TailleChaine = e.Graphics.MeasureString(CHAINE2, DeftCodeBarre)
+                    LargeurMesuree = TailleChaine.Width * 1.2
                 End If
 
                 ' 3.94 converts millimetres to hundredths of an inch, and this is a 4% margin,
@@ -272,12 +272,12 @@ Partial Public Class Form1
                 X_Ini = (0.04 * Largeur_Page_Points * 3.94) ' marge avant la première colonne
                 ' Scaled so that a 297 mm page starts 75 from the top. The user's vertical offset
                 ' is added and the hardware offset removed.
-                Y_Ini = 15 + 60 * (Hauteur_Page_Points / 297) + Me.DECALAGE_VERTICAL - DeltaHdcMm
+                Y_Ini = 15 + 60 * (Hauteur_Page_Points / 297) + Me.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
 
-                ' FontHeight is nonzero only when the width was measured above; otherwise half the
-                ' fixed width is used.
-                If FontHeight <> "0" Then
-                    LargeurCadre = FontHeight
+                ' LargeurMesuree is nonzero only when the width was measured above; otherwise half
+                ' the fixed width is used.
+                If LargeurMesuree <> "0" Then
+                    LargeurCadre = LargeurMesuree
                 Else
                     LargeurCadre = TailleCodeBarrePasLong_X / 2
                 End If
@@ -299,9 +299,8 @@ Partial Public Class Form1
                 'calcul du Pas en Y 
                 Y_Pas = Me.calcul_Pas_y(DeftCodeBarre, CoefCadreCommentaireY, CoefCadreTitreY, Me.ESPACECOMMENTAIRE, FontSizeComm)
 
-                ' NB_PAGES holds frames per page (rows × columns); it is the page-break threshold
-                ' tested in the loop below.
-                NB_PAGES = CalculNbLignes(Y_Ini, Y_Pas, Hauteur_Page_Points) * NBCOLONNESApasser
+                ' Rows × columns: the page-break threshold tested in the loop below.
+                NB_CADRES_PAR_PAGE = CalculNbLignes(Y_Ini, Y_Pas, Hauteur_Page_Points) * NBCOLONNESApasser
 
             Case 2
                 'taille réelle : 4 cm
@@ -314,14 +313,14 @@ Partial Public Class Form1
                 DeftCodeBarre = New Font(FONTCOURANTE, TailleCodeBarrepoints, FontStyle.Regular)
 
                 If LongueurCodeEtCle > 24 Then
-                    Grid = e.Graphics.MeasureString(CHAINE2, DeftCodeBarre)
-                    FontHeight = Grid.Width * 1.2
+                    TailleChaine = e.Graphics.MeasureString(CHAINE2, DeftCodeBarre)
+                    LargeurMesuree = TailleChaine.Width * 1.2
                 End If
                 X_Ini = (0.04 * Largeur_Page_Points * 3.94) ' marge avant la première colonne
-                Y_Ini = 10 + 60 * (Hauteur_Page_Points / 297) + Me.DECALAGE_VERTICAL - DeltaHdcMm
+                Y_Ini = 10 + 60 * (Hauteur_Page_Points / 297) + Me.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
 
-                If FontHeight <> "0" Then
-                    LargeurCadre = FontHeight
+                If LargeurMesuree <> "0" Then
+                    LargeurCadre = LargeurMesuree
                 Else
                     LargeurCadre = TailleCodeBarrePasLong_X / 2
                 End If
@@ -341,7 +340,7 @@ Partial Public Class Form1
                 'calcul du Pas en Y 
                 Y_Pas = Me.calcul_Pas_y(DeftCodeBarre, CoefCadreCommentaireY, CoefCadreTitreY, Me.ESPACECOMMENTAIRE, FontSizeComm)
 
-                NB_PAGES = CalculNbLignes(Y_Ini, Y_Pas, Hauteur_Page_Points) * NBCOLONNESApasser
+                NB_CADRES_PAR_PAGE = CalculNbLignes(Y_Ini, Y_Pas, Hauteur_Page_Points) * NBCOLONNESApasser
 
 
             Case 3
@@ -355,8 +354,8 @@ Partial Public Class Form1
                 DeftCodeBarre = New Font(FONTCOURANTE, TailleCodeBarrepoints, FontStyle.Regular)
 
                 If LongueurCodeEtCle > 24 Then
-                    Grid = e.Graphics.MeasureString(CHAINE2, DeftCodeBarre)
-                    FontHeight = Grid.Width
+                    TailleChaine = e.Graphics.MeasureString(CHAINE2, DeftCodeBarre)
+                    LargeurMesuree = TailleChaine.Width
                 End If
 
                 X_Ini = (0.04 * Largeur_Page_Points * 3.94) ' marge avant la première colonne
@@ -366,10 +365,10 @@ Partial Public Class Form1
                     X_Ini = X_Ini * 0.8
                 End If
 
-                Y_Ini = 10 + 55 * (Hauteur_Page_Points / 297) + Me.DECALAGE_VERTICAL - DeltaHdcMm
+                Y_Ini = 10 + 55 * (Hauteur_Page_Points / 297) + Me.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
 
-                If FontHeight <> "0" Then
-                    LargeurCadre = FontHeight
+                If LargeurMesuree <> "0" Then
+                    LargeurCadre = LargeurMesuree
                 Else
                     LargeurCadre = TailleCodeBarrePasLong_X / 2
                 End If
@@ -390,7 +389,7 @@ Partial Public Class Form1
                 'calcul du Pas en Y 
                 Y_Pas = Me.calcul_Pas_y(DeftCodeBarre, CoefCadreCommentaireY, CoefCadreTitreY, Me.ESPACECOMMENTAIRE, FontSizeComm)
 
-                NB_PAGES = CalculNbLignes(Y_Ini, Y_Pas, Hauteur_Page_Points) * NBCOLONNESApasser
+                NB_CADRES_PAR_PAGE = CalculNbLignes(Y_Ini, Y_Pas, Hauteur_Page_Points) * NBCOLONNESApasser
 
             Case 4
                 'taille réelle : 7.7 cm
@@ -403,8 +402,8 @@ Partial Public Class Form1
                 DeftCodeBarre = New Font(FONTCOURANTE, TailleCodeBarrepoints, FontStyle.Regular)
 
                 If LongueurCodeEtCle > 18 Then
-                    Grid = e.Graphics.MeasureString(CHAINE2, DeftCodeBarre)
-                    FontHeight = Grid.Width
+                    TailleChaine = e.Graphics.MeasureString(CHAINE2, DeftCodeBarre)
+                    LargeurMesuree = TailleChaine.Width
                 End If
                 X_Ini = (0.04 * Largeur_Page_Points * 3.94) ' marge avant la première colonne
 
@@ -412,10 +411,10 @@ Partial Public Class Form1
                     X_Ini = X_Ini * 0.8
                 End If
 
-                Y_Ini = 10 + 55 * (Hauteur_Page_Points / 297) + Me.DECALAGE_VERTICAL - DeltaHdcMm
+                Y_Ini = 10 + 55 * (Hauteur_Page_Points / 297) + Me.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
 
-                If FontHeight <> "0" Then
-                    LargeurCadre = FontHeight
+                If LargeurMesuree <> "0" Then
+                    LargeurCadre = LargeurMesuree
                 Else
                     LargeurCadre = TailleCodeBarrePasLong_X / 2
                 End If
@@ -433,7 +432,7 @@ Partial Public Class Form1
                 'calcul du Pas en Y 
                 Y_Pas = Me.calcul_Pas_y(DeftCodeBarre, CoefCadreCommentaireY, CoefCadreTitreY, Me.ESPACECOMMENTAIRE, FontSizeComm)
 
-                NB_PAGES = CalculNbLignes(Y_Ini, Y_Pas, Hauteur_Page_Points) * NBCOLONNESApasser
+                NB_CADRES_PAR_PAGE = CalculNbLignes(Y_Ini, Y_Pas, Hauteur_Page_Points) * NBCOLONNESApasser
 
             Case 5
                 'taille 9 cm
@@ -445,8 +444,8 @@ Partial Public Class Form1
                 DeftCodeBarre = New Font(FONTCOURANTE, TailleCodeBarrepoints, FontStyle.Regular)
 
                 If LongueurCodeEtCle > 14 Then
-                    Grid = e.Graphics.MeasureString(CHAINE2, DeftCodeBarre)
-                    FontHeight = Grid.Width
+                    TailleChaine = e.Graphics.MeasureString(CHAINE2, DeftCodeBarre)
+                    LargeurMesuree = TailleChaine.Width
                 End If
 
                 X_Ini = (0.04 * Largeur_Page_Points * 3.94) ' marge avant la première colonne
@@ -455,10 +454,10 @@ Partial Public Class Form1
                     X_Ini = X_Ini * 0.8
                 End If
 
-                Y_Ini = 10 + 15 * (Hauteur_Page_Points / 297) + Me.DECALAGE_VERTICAL - DeltaHdcMm
+                Y_Ini = 10 + 15 * (Hauteur_Page_Points / 297) + Me.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
 
-                If FontHeight <> "0" Then
-                    LargeurCadre = FontHeight
+                If LargeurMesuree <> "0" Then
+                    LargeurCadre = LargeurMesuree
                 Else
                     LargeurCadre = TailleCodeBarrePasLong_X / 2
                 End If
@@ -476,7 +475,7 @@ Partial Public Class Form1
                 'calcul du Pas en Y 
                 Y_Pas = Me.calcul_Pas_y(DeftCodeBarre, CoefCadreCommentaireY, CoefCadreTitreY, Me.ESPACECOMMENTAIRE, FontSizeComm)
 
-                NB_PAGES = CalculNbLignes(Y_Ini, Y_Pas, Hauteur_Page_Points) * NBCOLONNESApasser
+                NB_CADRES_PAR_PAGE = CalculNbLignes(Y_Ini, Y_Pas, Hauteur_Page_Points) * NBCOLONNESApasser
         End Select
 
         Dim rPen As New Pen(Color.LightGray)
@@ -610,10 +609,10 @@ Partial Public Class Form1
             XX = XX + 1
             e.HasMorePages = False
             II = II + 1
-            ' When the page holds NB_PAGES frames and some remain, ask for another page and leave;
-            ' the next PrintPage call resumes from II. The test runs after II is incremented, so a
+            ' When the page is full and some frames remain, ask for another page and leave; the
+            ' next PrintPage call resumes from II. The test runs after II is incremented, so a
             ' job that ends exactly at a page boundary gets no blank page.
-            If XX > NB_PAGES - 1 And II < NB_CODES_BARRES_A_IMPRIMER Then
+            If XX > NB_CADRES_PAR_PAGE - 1 And II < NB_CODES_BARRES_A_IMPRIMER Then
                 e.HasMorePages = True
                 XX = 0
                 rMyBrushCODEBARRE.Dispose() : rMyBrushCODEBARRETITLE.Dispose() : rMyBrushCODEBARRECOMMENTAIRE.Dispose() : rPen.Dispose()

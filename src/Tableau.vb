@@ -51,11 +51,11 @@ Public Class Tableau
 
         Dim hdcIC As IntPtr = e.Graphics.GetHdc 'Démarre la prise en compte dans le contexte 
 
-        Dim YcmXpixPRINTER As Single
+        Dim DECALAGEY_IMPRIMANTE As Single
         Dim DPIY_IMPRIMANTE As Integer
 
         DPIY_IMPRIMANTE = Form1.GetDeviceCaps(hdcIC, 90)
-        YcmXpixPRINTER = Form1.GetDeviceCaps(hdcIC, 113) / DPIY_IMPRIMANTE * 100
+        DECALAGEY_IMPRIMANTE = Form1.GetDeviceCaps(hdcIC, 113) / DPIY_IMPRIMANTE * 100
 
         e.Graphics.ReleaseHdc(hdcIC)
 
@@ -79,7 +79,7 @@ Public Class Tableau
         End If
 
         Dim nbcolonnes As Integer
-        Dim nblignes As Integer
+        Dim nbcadresparpage As Integer
 
         Dim x As Single = 100
         Dim y As Single = 75
@@ -158,7 +158,7 @@ Public Class Tableau
 
         Dim NbColonnes_borne As Integer = NbreChiffres
         Dim taille_code As SizeF = Nothing
-        Dim ii_width As Single = 0
+        Dim LargeurMesuree As Single = 0
 
         Dim intervalletitre As Single
 
@@ -182,31 +182,31 @@ Public Class Tableau
         Dim FONT_CODE_BARRE As Integer
         Dim FONTSIZE_TITRE As Integer
         Dim DECCOM As Integer
-        Dim fontlisible As Font
+        Dim fontcodebarre As Font
 
-        Dim MYLARGEURCOMMENTAIRE As Single
+        Dim LARGEURFIXE As Single
 
         Select Case Barcode.Form1.TAILLECODEBARRE + 1
             Case 1
                 FONT_CODE_BARRE = 24
                 If CODEPLUSLONG Then coef = 1.1
-                MYLARGEURCOMMENTAIRE = 370 * coef
+                LARGEURFIXE = 370 * coef
                 FONTSIZE_TITRE = 8
                 DECCOM = 13
-                fontlisible = New Font(TypeCodeEnCours_WINDOWS, FONT_CODE_BARRE, FontStyle.Regular)
+                fontcodebarre = New Font(TypeCodeEnCours_WINDOWS, FONT_CODE_BARRE, FontStyle.Regular)
 
 
                 If NbreChiffres > 24 Then
-                    taille_code = e.Graphics.MeasureString(CodeBarre, fontlisible)
-                    ii_width = taille_code.Width * 1.2
+                    taille_code = e.Graphics.MeasureString(CodeBarre, fontcodebarre)
+                    LargeurMesuree = taille_code.Width * 1.2
                 End If
 
                 x = 0.04 * LARGEUR_MM * 3.94
-                y = 15 + (60 * (HAUTEUR_MM / 297)) + Barcode.Form1.DECALAGE_VERTICAL - YcmXpixPRINTER
-                If ii_width <> "0" Then
-                    largeur = ii_width
+                y = 15 + (60 * (HAUTEUR_MM / 297)) + Barcode.Form1.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
+                If LargeurMesuree <> "0" Then
+                    largeur = LargeurMesuree
                 Else
-                    largeur = MYLARGEURCOMMENTAIRE / 2
+                    largeur = LARGEURFIXE / 2
                 End If
 
                 largeur = largeur * Barcode.Form1.COEFCADREX
@@ -217,28 +217,28 @@ Public Class Tableau
                 x = (LARGEUR_MM * 3.94 - nbcolonnes * largeur) / (nbcolonnes + 1)
                 PASX = largeur + x
 
-                PASY = Form1.calcul_Pas_y(fontlisible, COEFCADREY, intervalletitre, Barcode.Form1.ESPACECOMMENTAIRE, DECCOM)
-                nblignes = Form1.CalculNbLignes(y, PASY, HAUTEUR_MM) * nbcolonnes
+                PASY = Form1.calcul_Pas_y(fontcodebarre, COEFCADREY, intervalletitre, Barcode.Form1.ESPACECOMMENTAIRE, DECCOM)
+                nbcadresparpage = Form1.CalculNbLignes(y, PASY, HAUTEUR_MM) * nbcolonnes
 
             Case 2
                 FONT_CODE_BARRE = 36
                 If CODEPLUSLONG Then coef = 1.2
-                MYLARGEURCOMMENTAIRE = 450 * coef
+                LARGEURFIXE = 450 * coef
                 FONTSIZE_TITRE = 10
                 DECCOM = 14
-                fontlisible = New Font(TypeCodeEnCours_WINDOWS, FONT_CODE_BARRE, FontStyle.Regular)
+                fontcodebarre = New Font(TypeCodeEnCours_WINDOWS, FONT_CODE_BARRE, FontStyle.Regular)
 
                 If NbreChiffres > 24 Then
-                    taille_code = e.Graphics.MeasureString(CodeBarre, fontlisible)
-                    ii_width = taille_code.Width * 1.2
+                    taille_code = e.Graphics.MeasureString(CodeBarre, fontcodebarre)
+                    LargeurMesuree = taille_code.Width * 1.2
                 End If
 
                 x = 0.04 * LARGEUR_MM * 3.94
-                y = 10 + (60 * (HAUTEUR_MM / 297)) + Barcode.Form1.DECALAGE_VERTICAL - YcmXpixPRINTER
-                If ii_width <> "0" Then
-                    largeur = ii_width
+                y = 10 + (60 * (HAUTEUR_MM / 297)) + Barcode.Form1.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
+                If LargeurMesuree <> "0" Then
+                    largeur = LargeurMesuree
                 Else
-                    largeur = MYLARGEURCOMMENTAIRE / 2
+                    largeur = LARGEURFIXE / 2
                 End If
 
                 largeur = largeur * Barcode.Form1.COEFCADREX
@@ -247,31 +247,31 @@ Public Class Tableau
                 nbcolonnes = Min(nb_colonnes_possibles, Barcode.Form1.NBCOLONNES)
                 x = (LARGEUR_MM * 3.94 - nbcolonnes * largeur) / (nbcolonnes + 1)
                 PASX = largeur + x
-                PASY = Form1.calcul_Pas_y(fontlisible, COEFCADREY, intervalletitre, Barcode.Form1.ESPACECOMMENTAIRE, DECCOM)
-                nblignes = Form1.CalculNbLignes(y, PASY, HAUTEUR_MM) * nbcolonnes
+                PASY = Form1.calcul_Pas_y(fontcodebarre, COEFCADREY, intervalletitre, Barcode.Form1.ESPACECOMMENTAIRE, DECCOM)
+                nbcadresparpage = Form1.CalculNbLignes(y, PASY, HAUTEUR_MM) * nbcolonnes
 
             Case 3
                 FONT_CODE_BARRE = 40
                 If CODEPLUSLONG Then coef = 1.2
-                MYLARGEURCOMMENTAIRE = 570 * coef
+                LARGEURFIXE = 570 * coef
                 FONTSIZE_TITRE = 11
                 DECCOM = 14
-                fontlisible = New Font(TypeCodeEnCours_WINDOWS, FONT_CODE_BARRE, FontStyle.Regular)
+                fontcodebarre = New Font(TypeCodeEnCours_WINDOWS, FONT_CODE_BARRE, FontStyle.Regular)
 
                 If NbreChiffres > 24 Then
-                    taille_code = e.Graphics.MeasureString(CodeBarre, fontlisible)
-                    ii_width = taille_code.Width
+                    taille_code = e.Graphics.MeasureString(CodeBarre, fontcodebarre)
+                    LargeurMesuree = taille_code.Width
 
                 End If
 
                 x = 0.04 * LARGEUR_MM * 3.94
                 If CODEPLUSLONG Then x = x * 0.8
-                y = 10 + (55 * (HAUTEUR_MM / 297)) + Barcode.Form1.DECALAGE_VERTICAL - YcmXpixPRINTER
+                y = 10 + (55 * (HAUTEUR_MM / 297)) + Barcode.Form1.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
 
-                If ii_width <> "0" Then
-                    largeur = ii_width
+                If LargeurMesuree <> "0" Then
+                    largeur = LargeurMesuree
                 Else
-                    largeur = MYLARGEURCOMMENTAIRE / 2
+                    largeur = LARGEURFIXE / 2
                 End If
 
                 largeur = largeur * Barcode.Form1.COEFCADREX
@@ -281,30 +281,30 @@ Public Class Tableau
                 x = (LARGEUR_MM * 3.94 - nbcolonnes * largeur) / (nbcolonnes + 1)
                 PASX = largeur + x
 
-                PASY = Form1.calcul_Pas_y(fontlisible, COEFCADREY, intervalletitre, Barcode.Form1.ESPACECOMMENTAIRE, DECCOM)
-                nblignes = Form1.CalculNbLignes(y, PASY, HAUTEUR_MM) * nbcolonnes
+                PASY = Form1.calcul_Pas_y(fontcodebarre, COEFCADREY, intervalletitre, Barcode.Form1.ESPACECOMMENTAIRE, DECCOM)
+                nbcadresparpage = Form1.CalculNbLignes(y, PASY, HAUTEUR_MM) * nbcolonnes
 
             Case 4
                 FONT_CODE_BARRE = 60
 
                 If CODEPLUSLONG Then coef = 1.2
-                MYLARGEURCOMMENTAIRE = 750 * coef
+                LARGEURFIXE = 750 * coef
                 FONTSIZE_TITRE = 14
                 DECCOM = 18
-                fontlisible = New Font(TypeCodeEnCours_WINDOWS, FONT_CODE_BARRE, FontStyle.Regular)
+                fontcodebarre = New Font(TypeCodeEnCours_WINDOWS, FONT_CODE_BARRE, FontStyle.Regular)
 
 
                 If NbreChiffres > 18 Then
-                    taille_code = e.Graphics.MeasureString(CodeBarre, fontlisible)
-                    ii_width = taille_code.Width
+                    taille_code = e.Graphics.MeasureString(CodeBarre, fontcodebarre)
+                    LargeurMesuree = taille_code.Width
                 End If
                 x = 0.04 * LARGEUR_MM * 3.94
                 If CODEPLUSLONG Then x = x * 0.8
-                y = 10 + (55 * (HAUTEUR_MM / 297)) + Barcode.Form1.DECALAGE_VERTICAL - YcmXpixPRINTER
-                If ii_width <> "0" Then
-                    largeur = ii_width
+                y = 10 + (55 * (HAUTEUR_MM / 297)) + Barcode.Form1.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
+                If LargeurMesuree <> "0" Then
+                    largeur = LargeurMesuree
                 Else
-                    largeur = MYLARGEURCOMMENTAIRE / 2
+                    largeur = LARGEURFIXE / 2
                 End If
 
                 largeur = largeur * Barcode.Form1.COEFCADREX
@@ -313,29 +313,29 @@ Public Class Tableau
                 nbcolonnes = Min(nb_colonnes_possibles, Barcode.Form1.NBCOLONNES)
                 x = (LARGEUR_MM * 3.94 - nbcolonnes * largeur) / (nbcolonnes + 1)
                 PASX = largeur + x
-                PASY = Form1.calcul_Pas_y(fontlisible, COEFCADREY, intervalletitre, Barcode.Form1.ESPACECOMMENTAIRE, DECCOM)
-                nblignes = Form1.CalculNbLignes(y, PASY, HAUTEUR_MM) * nbcolonnes
+                PASY = Form1.calcul_Pas_y(fontcodebarre, COEFCADREY, intervalletitre, Barcode.Form1.ESPACECOMMENTAIRE, DECCOM)
+                nbcadresparpage = Form1.CalculNbLignes(y, PASY, HAUTEUR_MM) * nbcolonnes
 
             Case 5
                 FONT_CODE_BARRE = 72
                 If CODEPLUSLONG Then coef = 1.25
-                MYLARGEURCOMMENTAIRE = 850 * coef
+                LARGEURFIXE = 850 * coef
                 FONTSIZE_TITRE = 16
                 DECCOM = 22
-                fontlisible = New Font(TypeCodeEnCours_WINDOWS, FONT_CODE_BARRE, FontStyle.Regular)
+                fontcodebarre = New Font(TypeCodeEnCours_WINDOWS, FONT_CODE_BARRE, FontStyle.Regular)
 
                 If NbreChiffres > 14 Then
-                    taille_code = e.Graphics.MeasureString(CodeBarre, fontlisible)
-                    ii_width = taille_code.Width
+                    taille_code = e.Graphics.MeasureString(CodeBarre, fontcodebarre)
+                    LargeurMesuree = taille_code.Width
                 End If
 
                 x = 0.04 * LARGEUR_MM * 3.94
                 If CODEPLUSLONG Then x = x * 0.8
-                y = 10 + (15 * (HAUTEUR_MM / 297)) + Barcode.Form1.DECALAGE_VERTICAL - YcmXpixPRINTER
-                If ii_width <> "0" Then
-                    largeur = ii_width
+                y = 10 + (15 * (HAUTEUR_MM / 297)) + Barcode.Form1.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
+                If LargeurMesuree <> "0" Then
+                    largeur = LargeurMesuree
                 Else
-                    largeur = MYLARGEURCOMMENTAIRE / 2
+                    largeur = LARGEURFIXE / 2
                 End If
 
                 largeur = largeur * Barcode.Form1.COEFCADREX
@@ -345,8 +345,8 @@ Public Class Tableau
                 nbcolonnes = Min(nb_colonnes_possibles, Barcode.Form1.NBCOLONNES)
                 x = (LARGEUR_MM * 3.94 - nbcolonnes * largeur) / (nbcolonnes + 1)
                 PASX = largeur + x
-                PASY = Form1.calcul_Pas_y(fontlisible, COEFCADREY, intervalletitre, Barcode.Form1.ESPACECOMMENTAIRE, DECCOM)
-                nblignes = Form1.CalculNbLignes(y, PASY, HAUTEUR_MM) * nbcolonnes
+                PASY = Form1.calcul_Pas_y(fontcodebarre, COEFCADREY, intervalletitre, Barcode.Form1.ESPACECOMMENTAIRE, DECCOM)
+                nbcadresparpage = Form1.CalculNbLignes(y, PASY, HAUTEUR_MM) * nbcolonnes
         End Select
 
         Dim penCadre As New Pen(Drawing.Color.LightGray)
@@ -373,7 +373,7 @@ Public Class Tableau
                         TypeCodeEnCours_WINDOWS = "Code 128"
                 End Select
 
-                fontlisible = New Font(TypeCodeEnCours_WINDOWS, FONT_CODE_BARRE, FontStyle.Regular)
+                fontcodebarre = New Font(TypeCodeEnCours_WINDOWS, FONT_CODE_BARRE, FontStyle.Regular)
 
                 Select Case TypeCodeEnCours
                     Case "EAN 8"
@@ -439,29 +439,29 @@ Public Class Tableau
                 Dim MYHEIGHT As Single
 
 
-                MYHEIGHT = fontlisible.GetHeight() * 1.02 * (96 / Barcode.Form1.DPIY)
+                MYHEIGHT = fontcodebarre.GetHeight() * 1.02 * (96 / Barcode.Form1.DPIY)
 
                 Dim marge_AUDESSUS_TITRE = 0
                 Dim marge_AUDESSUS_COM = 0
                 Dim marge_ENDESSOUS_code_barre = 0
 
-                Dim fpixel As Font
-                Dim M_TITRE As Single
+                Dim fonttitre As Font
+                Dim TAILLE_POLICE As Single
 
 
                 If PremiereImpression = True Then
 
                     If Barcode.Form1.FONT_SIZE_TITRE >= 11 Then
-                        M_TITRE = Min((FONTSIZE_TITRE + (Barcode.Form1.FONT_SIZE_TITRE - 11)), FONTSIZE_TITRE + 20)
+                        TAILLE_POLICE = Min((FONTSIZE_TITRE + (Barcode.Form1.FONT_SIZE_TITRE - 11)), FONTSIZE_TITRE + 20)
                     Else
-                        M_TITRE = Max((FONTSIZE_TITRE + (Barcode.Form1.FONT_SIZE_TITRE - 11)), FONTSIZE_TITRE - 6)
+                        TAILLE_POLICE = Max((FONTSIZE_TITRE + (Barcode.Form1.FONT_SIZE_TITRE - 11)), FONTSIZE_TITRE - 6)
                     End If
 
-                    fpixel = New Font(Barcode.Form1.FONT_TITRE, M_TITRE, FontStyle.Regular)
+                    fonttitre = New Font(Barcode.Form1.FONT_TITRE, TAILLE_POLICE, FontStyle.Regular)
                     Dim fragment_titre As New RectangleF(xparapport + Barcode.Form1.DECALAGE_HORIZONTAL, yparapport + 2, largeur, 100)
                     e.Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
-                    e.Graphics.DrawString(Titre, fpixel, couleur_titre, fragment_titre, drawFormat)
-                    fpixel.Dispose()
+                    e.Graphics.DrawString(Titre, fonttitre, couleur_titre, fragment_titre, drawFormat)
+                    fonttitre.Dispose()
                     marge_AUDESSUS_TITRE = (intervalletitre * 14)
                 End If
 
@@ -469,7 +469,7 @@ Public Class Tableau
 
                 Dim fragmentcode As New RectangleF(xparapport + Barcode.Form1.DECALAGE_HORIZONTAL, yparapport + marge_AUDESSUS_TITRE, largeur, MYHEIGHT)
                 e.Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
-                e.Graphics.DrawString(CodeBarre, fontlisible, couleur_code, fragmentcode, drawFormat)
+                e.Graphics.DrawString(CodeBarre, fontcodebarre, couleur_code, fragmentcode, drawFormat)
                 If TypeCodeEnCours = "EAN 128" Or TypeCodeEnCours = "CODE 128" Then
                     Const DECALAGEOCR = 2
 
@@ -488,12 +488,12 @@ Public Class Tableau
                 If SecondeImpression Then
 
                     If Barcode.Form1.FONT_SIZE_COMMENTAIRE >= 11 Then
-                        M_TITRE = Min((FONTSIZE_TITRE + (Barcode.Form1.FONT_SIZE_COMMENTAIRE - 11)), FONTSIZE_TITRE + 20)
+                        TAILLE_POLICE = Min((FONTSIZE_TITRE + (Barcode.Form1.FONT_SIZE_COMMENTAIRE - 11)), FONTSIZE_TITRE + 20)
                     Else
-                        M_TITRE = Max((FONTSIZE_TITRE + (Barcode.Form1.FONT_SIZE_COMMENTAIRE - 11)), FONTSIZE_TITRE - 6) 'Commentaire
+                        TAILLE_POLICE = Max((FONTSIZE_TITRE + (Barcode.Form1.FONT_SIZE_COMMENTAIRE - 11)), FONTSIZE_TITRE - 6) 'Commentaire
                     End If
 
-                    Dim fontCommentaire As New Font(Barcode.Form1.FONT_COMMENTAIRE, M_TITRE, FontStyle.Regular)
+                    Dim fontCommentaire As New Font(Barcode.Form1.FONT_COMMENTAIRE, TAILLE_POLICE, FontStyle.Regular)
                     Dim fragmentCommentaire As New RectangleF(xparapport + Barcode.Form1.DECALAGE_HORIZONTAL, yparapport + MYHEIGHT + marge_AUDESSUS_TITRE + marge_AUDESSUS_COM + marge_ENDESSOUS_code_barre, largeur, 100)
                     e.Graphics.DrawString(Commentaire, fontCommentaire, couleur_commentaire, fragmentCommentaire, drawFormat)
                     fontCommentaire.Dispose()
@@ -518,7 +518,7 @@ Public Class Tableau
                 II += 1
 
 
-                If XX > (nblignes - 1) And (LIGNECOURANTE < nbcodes Or (LIGNECOURANTE = nbcodes And LIGNECOURANTE_OCCURENCE < NOMBRECODES)) Then
+                If XX > (nbcadresparpage - 1) And (LIGNECOURANTE < nbcodes Or (LIGNECOURANTE = nbcodes And LIGNECOURANTE_OCCURENCE < NOMBRECODES)) Then
                     If LIGNECOURANTE_OCCURENCE < NOMBRECODES Then
                         LIGNECOURANTE -= 1
                     Else
