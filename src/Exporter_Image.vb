@@ -11,7 +11,7 @@ Public Class Exporter_Image
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
         Dim reponse As DialogResult
-        Dim Rep_depart, fdscfd, format As String
+        Dim Rep_depart, NomFichier, format As String
 
         format = ComboFormat.Text
 
@@ -38,7 +38,7 @@ Public Class Exporter_Image
 
         If reponse = System.Windows.Forms.DialogResult.OK Then
 
-            fdscfd = SaveFileDialog1.FileName
+            NomFichier = SaveFileDialog1.FileName
 
             Try
 
@@ -97,19 +97,19 @@ Public Class Exporter_Image
                 'enregistrement
                 Select Case format
                     Case "png"
-                        img.Save(fdscfd, System.Drawing.Imaging.ImageFormat.Png)
+                        img.Save(NomFichier, System.Drawing.Imaging.ImageFormat.Png)
 
                     Case "bmp"
-                        img.Save(fdscfd, System.Drawing.Imaging.ImageFormat.Bmp)
+                        img.Save(NomFichier, System.Drawing.Imaging.ImageFormat.Bmp)
 
                     Case "gif"
-                        img.Save(fdscfd, System.Drawing.Imaging.ImageFormat.Gif)
+                        img.Save(NomFichier, System.Drawing.Imaging.ImageFormat.Gif)
 
                     Case "jpg"
-                        img.Save(fdscfd, System.Drawing.Imaging.ImageFormat.Jpeg)
+                        img.Save(NomFichier, System.Drawing.Imaging.ImageFormat.Jpeg)
 
                     Case "tiff"
-                        img.Save(fdscfd, System.Drawing.Imaging.ImageFormat.Tiff)
+                        img.Save(NomFichier, System.Drawing.Imaging.ImageFormat.Tiff)
 
                 End Select
                 grap.Dispose() : img.Dispose() : typo.Dispose() : TheBrush.Dispose() : TheBrush_B.Dispose()
@@ -122,7 +122,7 @@ Public Class Exporter_Image
                 If CheckBoxOuvrirDossier.Checked = True Then
                     ' Selects the saved file in a new Explorer window. The path is quoted so
                     ' spaces survive.
-                    Process.Start("explorer.exe", " /n, /select,""" & System.IO.Path.GetFullPath(fdscfd) & """")
+                    Process.Start("explorer.exe", " /n, /select,""" & System.IO.Path.GetFullPath(NomFichier) & """")
                 End If
 
             Catch ex As Exception

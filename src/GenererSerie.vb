@@ -2,31 +2,31 @@ Public Class GenererSerie
     Public LIGNES_CREEES As Boolean = False
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim FromWith As Integer
-        Dim ToWidth As Integer = 0
+        Dim ValeurDe As Integer
+        Dim ValeurA As Integer = 0
         Dim i As Integer = 0
         Dim j As Integer = 0
         Dim sNb As String
         Dim Prefixe As String
         Dim Suffixe As String
-        Dim sTitre As String
+        Dim sCode As String
         Dim iNbrChiffres As Integer
         Dim reponse As String
         Dim Format As String
 
         ' Val reads leading digits and gives 0 for an empty box; MaxLength 9 keeps the value at
         ' most 999,999,999, inside Integer range.
-        FromWith = Val(TextBoxDe.Text)
-        ToWidth = Val(TextBoxA.Text)
+        ValeurDe = Val(TextBoxDe.Text)
+        ValeurA = Val(TextBoxA.Text)
 
         ' An empty or zero To does nothing, with no message.
-        If ToWidth = 0 Then
+        If ValeurA = 0 Then
 
             Exit Sub
         End If
 
         ' Equal values are accepted and give a single row.
-        If ToWidth < FromWith Then
+        If ValeurA < ValeurDe Then
             MsgBox("Value 'To' must be greater than value 'From'")
             Exit Sub
         End If
@@ -56,7 +56,7 @@ Public Class GenererSerie
         'compléter par des zéros à gauche pour atteindre 9 chiffres ou plus si besoin)
         iNbrChiffres = CompterNbChiffres(TextBoxDe.Text)
 
-        For i = FromWith To ToWidth
+        For i = ValeurDe To ValeurA
             Dim result As String
             'Version d'essai
             If Form1.Combo_Code.Tag = "0" Or Form1.STATUTLICENCE = 1 Then
@@ -88,12 +88,12 @@ Public Class GenererSerie
             ' 007 to 012, From "7" gives no padding, and numbers longer than the width are kept
             ' whole.
             result = CompleteZerosAGauche(Trim(i.ToString), iNbrChiffres)
-            sTitre = Prefixe + result + Suffixe
+            sCode = Prefixe + result + Suffixe
             Form1.FrmTableau.DataGridViewCode.Rows.Add()
             ' Row j is the row just added only because the table was cleared above and exactly one
             ' row is added per turn.
             Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Type").Value = Format
-            Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Code").Value = sTitre
+            Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Code").Value = sCode
             Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Nombre").Value = sNb
 
             j = j + 1
@@ -139,8 +139,8 @@ Public Class GenererSerie
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim FromWith As Integer
-        Dim ToWidth As Integer
+        Dim ValeurDe As Integer
+        Dim ValeurA As Integer
         Dim i As Integer
         Dim sNb As String
         Dim sTitre As String
@@ -150,9 +150,9 @@ Public Class GenererSerie
         Dim Suffixe As String
         Dim Format As String
         Dim iNbrChiffres As Integer
-        FromWith = Val(TextBoxDe.Text)
-        ToWidth = Val(TextBoxA.Text)
-        If ToWidth < FromWith Then
+        ValeurDe = Val(TextBoxDe.Text)
+        ValeurA = Val(TextBoxA.Text)
+        If ValeurA < ValeurDe Then
             MsgBox("Value 'To' must be greater than value 'From'")
             Exit Sub
 
@@ -167,10 +167,10 @@ Public Class GenererSerie
         sNb = Trim(ListNbCodeBarres.Value.ToString)
         Prefixe = TextBoxPrefixe.Text
         Suffixe = TextBoxSuffixe.Text
-        If ToWidth <> 0 Then
+        If ValeurA <> 0 Then
             'compléter par des zéros à gauche pour atteindre 9 chiffres ou plus si besoin)
             iNbrChiffres = CompterNbChiffres(TextBoxDe.Text)
-            For i = FromWith To ToWidth
+            For i = ValeurDe To ValeurA
                 Dim result As String
                 result = CompleteZerosAGauche(Trim(i.ToString), iNbrChiffres)
                 sTitre = Prefixe + result + Suffixe
@@ -209,8 +209,8 @@ Public Class GenererSerie
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Dim FromWith As Integer
-        Dim ToWidth As Integer
+        Dim ValeurDe As Integer
+        Dim ValeurA As Integer
         Dim i As Integer
         Dim sNb As String
         Dim sCom As String
@@ -223,9 +223,9 @@ Public Class GenererSerie
         Format = ComboFormat.Text
 
         sNb = Trim(ListNbCodeBarres.Value.ToString)
-        FromWith = Val(TextBoxDe.Text)
-        ToWidth = Val(TextBoxA.Text)
-        If ToWidth < FromWith Then
+        ValeurDe = Val(TextBoxDe.Text)
+        ValeurA = Val(TextBoxA.Text)
+        If ValeurA < ValeurDe Then
             MsgBox("Value 'To' must be greater than value 'From'")
             Exit Sub
 
@@ -238,10 +238,10 @@ Public Class GenererSerie
 
         Prefixe = TextBoxPrefixe.Text
         Suffixe = TextBoxSuffixe.Text
-        If ToWidth <> 0 Then
+        If ValeurA <> 0 Then
             'compléter par des zéros à gauche pour atteindre 9 chiffres ou plus si besoin)
             iNbrChiffres = CompterNbChiffres(TextBoxDe.Text)
-            For i = FromWith To ToWidth
+            For i = ValeurDe To ValeurA
                 Dim result As String
                 result = CompleteZerosAGauche(Trim(i.ToString), iNbrChiffres)
                 sCom = Prefixe + result + Suffixe

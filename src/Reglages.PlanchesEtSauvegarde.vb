@@ -491,8 +491,6 @@ Partial Public Class Reglages
         Dim initial, FolderInit As String
         Dim ChaineFrom24Vers50 As String
 
-        Dim fichier As String
-
         Dim objOpenFileDialog = New OpenFileDialog()
         FolderInit = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         initial = GetSetting("gxname", "nor", "CHRE", FolderInit)
@@ -525,10 +523,9 @@ Partial Public Class Reglages
             ' Val gives 0 for text that is not a number, and its Double result is rounded to
             ' Integer. An index the combo lacks throws and is ignored, keeping the current
             ' selection.
-            Dim chaine As Integer = Val(Stream.ReadLine())
-            fichier = Trim(chaine.ToString)
+            Dim IndexTaille As Integer = Val(Stream.ReadLine())
             Try
-                ComboTaille.SelectedIndex = chaine
+                ComboTaille.SelectedIndex = IndexTaille
             Catch ex As Exception
             End Try
             CheckBoxLimiter.Checked = (Stream.ReadLine() = "True") 'EnableLimit
@@ -550,9 +547,9 @@ Partial Public Class Reglages
             Catch ex As Exception
             End Try
 
-            Dim varia = Stream.ReadLine()
+            Dim Portrait = Stream.ReadLine()
             ' Only the exact text "False" selects landscape. Anything else selects portrait.
-            If varia = "False" Then
+            If Portrait = "False" Then
                 RadioButtonPaysage.Checked = True
             Else
                 RadioButtonPortrait.Checked = True
@@ -667,10 +664,10 @@ Partial Public Class Reglages
             DEMARRAGE = True
 
             ' Only "True" selects inches; a missing line, as in an older file, keeps cm.
-            Dim champ15 As Boolean = (Stream.ReadLine() = "True")
+            Dim EnPouces As Boolean = (Stream.ReadLine() = "True")
 
             'Unite (dépend unité 'inches' ou 'cm')
-            If champ15 = True Then
+            If EnPouces = True Then
                 ' Limits in inches are the cm limits divided by 2.54: 800 cm is about 314.96 in
                 ' and 0.5 cm about 0.197 in.
                 ListLargeurPage.Maximum = 800 / 2.54

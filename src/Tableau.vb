@@ -734,13 +734,13 @@ Public Class Tableau
 
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             SaveSetting("gxname", "nor", "CHTB", System.IO.Path.GetDirectoryName(OpenFileDialog1.FileName))
-            OpenFileChrono(OpenFileDialog1.FileName)
+            OuvrirFichierTableau(OpenFileDialog1.FileName)
         End If
 
     End Sub
 
 
-    Sub OpenFileChrono(ByVal Fname As String)
+    Sub OuvrirFichierTableau(ByVal Fname As String)
 
         Dim PREMIERELECTURE As Boolean = True
         Dim letitre As Boolean = False
@@ -748,39 +748,39 @@ Public Class Tableau
         j = 0
 
         Dim hd1, hd2, hd3, hd4, hd5 As String
-        Dim FichierExcel As System.IO.StreamReader
+        Dim FichierTableau As System.IO.StreamReader
         Try
-            FichierExcel = System.IO.File.OpenText(Fname)
+            FichierTableau = System.IO.File.OpenText(Fname)
         Catch ex As Exception
             MsgBox(ex.Message)
             Exit Sub
         End Try
         DataGridViewCode.Rows.Clear()
         Try
-            hd1 = FichierExcel.ReadLine
-            hd2 = FichierExcel.ReadLine
-            hd3 = FichierExcel.ReadLine
-            hd4 = FichierExcel.ReadLine
-            hd5 = FichierExcel.ReadLine
+            hd1 = FichierTableau.ReadLine
+            hd2 = FichierTableau.ReadLine
+            hd3 = FichierTableau.ReadLine
+            hd4 = FichierTableau.ReadLine
+            hd5 = FichierTableau.ReadLine
 
-            FichierExcel.ReadLine()
-            FichierExcel.ReadLine()
-            FichierExcel.ReadLine()
-            FichierExcel.ReadLine()
+            FichierTableau.ReadLine()
+            FichierTableau.ReadLine()
+            FichierTableau.ReadLine()
+            FichierTableau.ReadLine()
 
-            Do While FichierExcel.Peek <> -1
+            Do While FichierTableau.Peek <> -1
 
                 DataGridViewCode.Rows.Add()
-                DataGridViewCode.Rows(j).Cells(hd1).Value = FichierExcel.ReadLine
-                DataGridViewCode.Rows(j).Cells(hd2).Value = FichierExcel.ReadLine
-                DataGridViewCode.Rows(j).Cells(hd3).Value = FichierExcel.ReadLine
-                DataGridViewCode.Rows(j).Cells(hd4).Value = FichierExcel.ReadLine
-                DataGridViewCode.Rows(j).Cells(hd5).Value = FichierExcel.ReadLine
+                DataGridViewCode.Rows(j).Cells(hd1).Value = FichierTableau.ReadLine
+                DataGridViewCode.Rows(j).Cells(hd2).Value = FichierTableau.ReadLine
+                DataGridViewCode.Rows(j).Cells(hd3).Value = FichierTableau.ReadLine
+                DataGridViewCode.Rows(j).Cells(hd4).Value = FichierTableau.ReadLine
+                DataGridViewCode.Rows(j).Cells(hd5).Value = FichierTableau.ReadLine
 
-                FichierExcel.ReadLine()
-                FichierExcel.ReadLine()
-                FichierExcel.ReadLine()
-                FichierExcel.ReadLine()
+                FichierTableau.ReadLine()
+                FichierTableau.ReadLine()
+                FichierTableau.ReadLine()
+                FichierTableau.ReadLine()
 
                 j += 1
                 If (Form1.Combo_Code.Tag = "0" Or Form1.STATUTLICENCE = 1) Then
@@ -799,7 +799,7 @@ Public Class Tableau
             MsgBox(ex.Message)
         End Try
 
-        FichierExcel.Close()
+        FichierTableau.Close()
 
     End Sub
 
@@ -816,7 +816,7 @@ Public Class Tableau
         SaveFileDialog1.FilterIndex = 2
         SaveFileDialog1.Title = "Save as"
 
-        Dim FichierExcel As System.IO.StreamWriter
+        Dim FichierTableau As System.IO.StreamWriter
 
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             DataGridViewCode.EndEdit()
@@ -824,36 +824,36 @@ Public Class Tableau
             SaveSetting("gxname", "nor", "CHTB", System.IO.Path.GetDirectoryName(SaveFileDialog1.FileName))
             Try
 
-                FichierExcel = System.IO.File.CreateText(NOMFICHIER)
+                FichierTableau = System.IO.File.CreateText(NOMFICHIER)
                 Dim Y As Integer
                 Dim X As Integer
                 For X = 0 To DataGridViewCode.ColumnCount - 1
-                    FichierExcel.WriteLine(DataGridViewCode.Columns(X).Name)
+                    FichierTableau.WriteLine(DataGridViewCode.Columns(X).Name)
                 Next
 
-                FichierExcel.WriteLine("")
-                FichierExcel.WriteLine("")
-                FichierExcel.WriteLine("")
-                FichierExcel.WriteLine("")
+                FichierTableau.WriteLine("")
+                FichierTableau.WriteLine("")
+                FichierTableau.WriteLine("")
+                FichierTableau.WriteLine("")
 
                 For Y = 0 To DataGridViewCode.RowCount - 1
 
                     For X = 0 To DataGridViewCode.ColumnCount - 1
 
-                        FichierExcel.WriteLine(DataGridViewCode.Rows(Y).Cells(X).Value)
+                        FichierTableau.WriteLine(DataGridViewCode.Rows(Y).Cells(X).Value)
                     Next
 
-                    FichierExcel.WriteLine("")
-                    FichierExcel.WriteLine("")
-                    FichierExcel.WriteLine("")
-                    FichierExcel.WriteLine("")
+                    FichierTableau.WriteLine("")
+                    FichierTableau.WriteLine("")
+                    FichierTableau.WriteLine("")
+                    FichierTableau.WriteLine("")
 
                 Next
 
-                FichierExcel.Close()
+                FichierTableau.Close()
 
             Catch er As Exception
-                If FichierExcel IsNot Nothing Then FichierExcel.Close()
+                If FichierTableau IsNot Nothing Then FichierTableau.Close()
                 MsgBox(er.Message)
             End Try
         End If
@@ -982,7 +982,7 @@ Public Class Tableau
     End Sub
 
     Private Sub Button_ImportOpen_Office_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_ImportOpen_Office.Click
-        Dim line_values As Object()
+        Dim proprietes As Object()
         Dim TypeCodeEnCours As String
         Dim valeur_code As String = ""
         Dim valeur_titre As String = ""
@@ -998,8 +998,8 @@ Public Class Tableau
         Dim COL_COMMENTAIRE As Integer
         Dim COL_NOMBRE As Integer
         Dim numcolonne As Integer
-        line_values = New Object() {}
-        Dim VERIFICATION_EXCEL As Boolean = True
+        proprietes = New Object() {}
+        Dim VERIFICATION_OPENOFFICE As Boolean = True
         Dim BdDok_Display As Boolean = False
 
         infosimportees = 0
@@ -1029,38 +1029,38 @@ Public Class Tableau
             Dim oServiceManager As Object
             Dim oSheet As Object
             Dim entete As String
-            Dim GService As Object
-            Dim w As Object
+            Dim oDocument As Object
+            Dim oDesktop As Object
 
             'ouvrir open office
             Try
                 oServiceManager = CreateObject("com.sun.star.ServiceManager")
-                w = oServiceManager.createInstance("com.sun.star.frame.Desktop")
+                oDesktop = oServiceManager.createInstance("com.sun.star.frame.Desktop")
             Catch ex As Exception
-                VERIFICATION_EXCEL = False
+                VERIFICATION_OPENOFFICE = False
 
             End Try
-            If VERIFICATION_EXCEL = False Then
+            If VERIFICATION_OPENOFFICE = False Then
                 MsgBox("This function requires OpenOffice Calc" & vbNewLine & vbNewLine & "You can install it for free from openoffice.org", MsgBoxStyle.Information, "Barcode Express")
                 Exit Sub
             End If
             Try
                 'charger le fichier
-                GService = w.loadComponentFromURL(New Uri(FILENAME).AbsoluteUri, "_blank", 0, line_values)
+                oDocument = oDesktop.loadComponentFromURL(New Uri(FILENAME).AbsoluteUri, "_blank", 0, proprietes)
 
             Catch ex As Exception
                 MsgBox("Invalid file format", MsgBoxStyle.Information, "Barcode Express")
                 Exit Sub
             End Try
-            GService.CurrentController.Frame.ContainerWindow.setVisible(False)
+            oDocument.CurrentController.Frame.ContainerWindow.setVisible(False)
 
             Try
-                oSheet = GService.Sheets.getByIndex(0)
+                oSheet = oDocument.Sheets.getByIndex(0)
 
 
             Catch ex As Exception
                 MsgBox("Invalid file format", MsgBoxStyle.Information, "Barcode Express")
-                GService.close(True)
+                oDocument.close(True)
                 Exit Sub
             End Try
 
@@ -1166,7 +1166,7 @@ Public Class Tableau
                 MsgBox("The array does not contain any columns." & vbNewLine & vbNewLine & "-The arraw must contain at least one column with the title Type or Code" & vbNewLine & vbNewLine & "-The header (column titles) must be located on the very first row, and on the first sheet of the file.", MsgBoxStyle.Information, "Barcode Express")
             End If
 
-            GService.close(True)
+            oDocument.close(True)
             If (li - 2 - lignesexclues) >= 0 Then MsgBox(Str(li - 2 - lignesexclues) & " rows successfully imported", MsgBoxStyle.Information, "Barcode Express")
 
         End If
@@ -1218,13 +1218,11 @@ Public Class Tableau
 
             'ouvrir excel
             Try
-                Dim oo_App As New Excel.Application
-                xlapp = oo_App
+                xlapp = New Excel.Application
 
             Catch ex As Exception
                 Try
-                    Dim oo_App As New Excel.Application
-                    xlapp = oo_App
+                    xlapp = New Excel.Application
 
                 Catch ex2 As Exception
 

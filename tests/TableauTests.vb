@@ -49,7 +49,7 @@ Public Class TableauTests
         Dim Touches As New Clavier("type " & Chemin, "key Return")
         T.Enregistrer.PerformClick()
         T.DataGridViewCode.Rows.Clear()
-        T.OpenFileChrono(Chemin)
+        T.OuvrirFichierTableau(Chemin)
         Assert.Equal(3, T.DataGridViewCode.RowCount)
         Assert.Equal("7654322", T.DataGridViewCode.Rows(1).Cells("Code").Value)
         Assert.Equal("Titre 3", T.DataGridViewCode.Rows(2).Cells("Titre").Value)
