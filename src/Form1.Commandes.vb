@@ -628,7 +628,7 @@ Partial Public Class Form1
         If RadioButtonEAN8.Checked = True Then
             strrandom = String.Empty
             For i As Integer = 1 To 7
-                strrandom &= CInt(Math.Floor(10 * Rnd())) + 0
+                strrandom &= CInt(Math.Floor(10 * Rnd()))
             Next
             Combo_Code.Text = strrandom
             ' For EAN 8 and 13 the TextChanged handler already renders once the text reaches 7 or
@@ -639,7 +639,7 @@ Partial Public Class Form1
         If RadioButtonEAN13.Checked = True Then
             strrandom = String.Empty
             For i As Integer = 1 To 12
-                strrandom &= CInt(Math.Floor(10 * Rnd())) + 0
+                strrandom &= CInt(Math.Floor(10 * Rnd()))
             Next
             Combo_Code.Text = strrandom
             ButtonValider.PerformClick()
@@ -647,13 +647,10 @@ Partial Public Class Form1
 
         If RadioButtonEAN128.Checked = True Or RadioButtonCode128.Checked = True Then
             strrandom = String.Empty
-            Dim universalRandomizer2 As New Random()
-            Dim randomResult As Integer
             ' Next(2, 40) excludes 40, so the length is 2 to 39. That always meets the 2-character
             ' minimum of ButtonValider.
-            randomResult = universalRandomizer2.Next(2, 40)
-            For i As Integer = 1 To randomResult
-                strrandom &= CInt(Math.Floor(10 * Rnd())) + 0
+            For i As Integer = 1 To New Random().Next(2, 40)
+                strrandom &= CInt(Math.Floor(10 * Rnd()))
             Next
             Combo_Code.Text = strrandom
             creerCodebarre()

@@ -276,7 +276,7 @@ Partial Public Class Form1
 
                 ' LargeurMesuree is nonzero only when the width was measured above; otherwise half
                 ' the fixed width is used.
-                If LargeurMesuree <> "0" Then
+                If LargeurMesuree <> 0 Then
                     LargeurCadre = LargeurMesuree
                 Else
                     LargeurCadre = TailleCodeBarrePasLong_X / 2
@@ -319,7 +319,7 @@ Partial Public Class Form1
                 X_Ini = (0.04 * Largeur_Page_Points * 3.94) ' marge avant la première colonne
                 Y_Ini = 10 + 60 * (Hauteur_Page_Points / 297) + Me.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
 
-                If LargeurMesuree <> "0" Then
+                If LargeurMesuree <> 0 Then
                     LargeurCadre = LargeurMesuree
                 Else
                     LargeurCadre = TailleCodeBarrePasLong_X / 2
@@ -367,7 +367,7 @@ Partial Public Class Form1
 
                 Y_Ini = 10 + 55 * (Hauteur_Page_Points / 297) + Me.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
 
-                If LargeurMesuree <> "0" Then
+                If LargeurMesuree <> 0 Then
                     LargeurCadre = LargeurMesuree
                 Else
                     LargeurCadre = TailleCodeBarrePasLong_X / 2
@@ -413,7 +413,7 @@ Partial Public Class Form1
 
                 Y_Ini = 10 + 55 * (Hauteur_Page_Points / 297) + Me.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
 
-                If LargeurMesuree <> "0" Then
+                If LargeurMesuree <> 0 Then
                     LargeurCadre = LargeurMesuree
                 Else
                     LargeurCadre = TailleCodeBarrePasLong_X / 2
@@ -456,7 +456,7 @@ Partial Public Class Form1
 
                 Y_Ini = 10 + 15 * (Hauteur_Page_Points / 297) + Me.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
 
-                If LargeurMesuree <> "0" Then
+                If LargeurMesuree <> 0 Then
                     LargeurCadre = LargeurMesuree
                 Else
                     LargeurCadre = TailleCodeBarrePasLong_X / 2
@@ -680,12 +680,12 @@ Partial Public Class Form1
     Function CalculNbLignes(ByVal Yini As Integer, ByVal Ypas As Integer, ByVal HauteurPage As Integer) As Integer
 
         Dim NBYLIGNES, YHAUTEURDISPO As Integer
-        Dim YPastoDevideInt As Object
+        Dim YPasMm As Double
         'le nb de lignes se définit par la hauteur de la page - l'espace initial / par le Ypas
 
-        YPastoDevideInt = Ypas / 3.94
+        YPasMm = Ypas / 3.94
         YHAUTEURDISPO = HauteurPage - (Yini / 3.94)
-        NBYLIGNES = Math.Floor(YHAUTEURDISPO / YPastoDevideInt)
+        NBYLIGNES = Math.Floor(YHAUTEURDISPO / YPasMm)
         If NBYLIGNES = 0 Then NBYLIGNES = 1
 
         CalculNbLignes = NBYLIGNES
@@ -701,13 +701,12 @@ Partial Public Class Form1
         'il faut ajouter la marge 2 * Xini
 
         Dim NBCADRESDANSLIGNE As Integer
-        Dim LargeurCadrecm As Single = LargeurCadre / 3.94 'largeur du cadre
-        Dim LargeurPagecm As Single = LargeurPagemm 'largeur de la page
+        Dim LargeurCadremm As Single = LargeurCadre / 3.94 'largeur du cadre
 
         'Math.Floor fonction entiere inferieure
-        NBCADRESDANSLIGNE = Math.Floor(LargeurPagecm / LargeurCadrecm)
+        NBCADRESDANSLIGNE = Math.Floor(LargeurPagemm / LargeurCadremm)
 
-        While (LargeurPagecm - NBCADRESDANSLIGNE * LargeurCadrecm) < (Xini * 2 / 3.94)
+        While (LargeurPagemm - NBCADRESDANSLIGNE * LargeurCadremm) < (Xini * 2 / 3.94)
             NBCADRESDANSLIGNE = NBCADRESDANSLIGNE - 1
         End While
 

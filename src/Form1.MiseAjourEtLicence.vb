@@ -24,10 +24,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripNewVersionDispo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripNewVersionDispo.Click
-        Dim r As String
+        Dim r As DialogResult
         If NouvelleVersionDisponible() Then
             r = MessageBox.Show("A newer version of the software is available" + vbCrLf + "Do you want to download it now?", "Download the latest version", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2)
-            If r = vbYes Then
+            If r = Windows.Forms.DialogResult.Yes Then
                 MiseAjour.ShowDialog()
             End If
         End If

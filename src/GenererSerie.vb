@@ -178,9 +178,9 @@ Public Class GenererSerie
                 Try
                     ' Each cell is written only when its text is non-empty, so an empty type or
                     ' title leaves the existing value.
-                    If CStr(Format).Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Type").Value = Format
-                    If CStr(sTitre).Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Titre").Value = sTitre
-                    If CStr(sNb).Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Nombre").Value = sNb
+                    If Format.Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Type").Value = Format
+                    If sTitre.Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Titre").Value = sTitre
+                    If sNb.Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Nombre").Value = sNb
                     j = j + 1
                 Catch ex As Exception
                     Exit Sub
@@ -194,9 +194,9 @@ Public Class GenererSerie
             For i = 0 To Form1.FrmTableau.DataGridViewCode.RowCount - 1
                 sTitre = Prefixe + Suffixe
                 Try
-                    If CStr(Format).Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Type").Value = Format
-                    If CStr(sTitre).Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Titre").Value = sTitre
-                    If CStr(sNb).Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Nombre").Value = sNb
+                    If Format.Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Type").Value = Format
+                    If sTitre.Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Titre").Value = sTitre
+                    If sNb.Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Nombre").Value = sNb
                     j = j + 1
                 Catch ex As Exception
 
@@ -247,9 +247,9 @@ Public Class GenererSerie
                 sCom = Prefixe + result + Suffixe
                 Try
 
-                    If CStr(Format).Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Type").Value = Format
-                    If CStr(sCom).Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Commentaire").Value = sCom
-                    If CStr(sNb).Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Nombre").Value = sNb
+                    If Format.Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Type").Value = Format
+                    If sCom.Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Commentaire").Value = sCom
+                    If sNb.Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Nombre").Value = sNb
                     j = j + 1
                 Catch ex As Exception
                     ' As with titles, comments past the last existing row end the loop here.
@@ -264,9 +264,9 @@ Public Class GenererSerie
 
                 sCom = Prefixe + Suffixe
                 Try
-                    If CStr(Format).Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Type").Value = Format
-                    If CStr(sCom).Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Commentaire").Value = sCom
-                    If CStr(sNb).Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Nombre").Value = sNb
+                    If Format.Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Type").Value = Format
+                    If sCom.Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Commentaire").Value = sCom
+                    If sNb.Length > 0 Then Form1.FrmTableau.DataGridViewCode.Rows.Item(j).Cells.Item("Nombre").Value = sNb
                     j = j + 1
                 Catch ex As Exception
 

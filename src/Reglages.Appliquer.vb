@@ -85,8 +85,8 @@ Partial Public Class Reglages
             SaveSetting("gxname", "nor", "INCH", "1")
             ' Form1 always gets the page size in centimetres. For example 8.5 in × 2.54 = 21.59
             ' cm.
-            Form1.HAUTEUR_PAGE = Convert.ToDouble(ListHauteurPage.Value) * 2.54
-            Form1.LARGEUR_PAGE = Convert.ToDouble(ListLargeurPage.Value) * 2.54
+            Form1.HAUTEUR_PAGE = ListHauteurPage.Value * 2.54
+            Form1.LARGEUR_PAGE = ListLargeurPage.Value * 2.54
 
         End If
 

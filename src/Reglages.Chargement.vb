@@ -270,12 +270,12 @@ Partial Public Class Reglages
         ' is that culture's decimal separator.
         Dim separatorDecimal As String = 0.5.ToString().Substring(1, 1)
 
-        NombreString = NombreString.Replace(".", separatorDecimal).ToString
-        Dim NombreSString As String = NombreString.Replace(",", separatorDecimal).ToString
+        NombreString = NombreString.Replace(".", separatorDecimal)
+        NombreString = NombreString.Replace(",", separatorDecimal)
 
         ' The TryParse result is not checked. On failure NombreDouble is set to 0, and 0 is what
         ' gets returned.
-        Double.TryParse(NombreSString, NombreDouble)
+        Double.TryParse(NombreString, NombreDouble)
         Return NombreDouble
 
 

@@ -19,10 +19,10 @@ Partial Public Class Reglages
             If (Form1.INCHES = False) Then
                 'si le paramètre d'unité inches n'est pas sélectionné
                 ListLargeurPage.Value = 21
-                ListHauteurPage.Value = 0.1 * 297
+                ListHauteurPage.Value = 29.7
             Else
-                ListLargeurPage.Value = 0.01 * 827
-                ListHauteurPage.Value = 0.01 * 1169
+                ListLargeurPage.Value = 8.27
+                ListHauteurPage.Value = 11.69
             End If
 
 
@@ -211,11 +211,11 @@ Partial Public Class Reglages
             ' A5 is 14.8 x 21 cm or 5.83 x 8.27 in.
             If (Form1.INCHES = False) Then
                 'Si le paramétre d'unité inches n'est pas sélectionné
-                ListLargeurPage.Value = 0.1 * 148
+                ListLargeurPage.Value = 14.8
                 ListHauteurPage.Value = 21
             Else
-                ListLargeurPage.Value = 0.01 * 583
-                ListHauteurPage.Value = 0.01 * 827
+                ListLargeurPage.Value = 5.83
+                ListHauteurPage.Value = 8.27
             End If
 
             If (RdButton_3x4_A5.Checked) Then
@@ -254,10 +254,10 @@ Partial Public Class Reglages
             ' US Letter is 21.59 x 27.94 cm or 8.5 x 11 in.
             If (Form1.INCHES = False) Then
                 'Si le paramétre d'unité inches n'est pas sélectionné
-                ListLargeurPage.Value = 0.01 * 2159
-                ListHauteurPage.Value = 0.01 * 2794
+                ListLargeurPage.Value = 21.59
+                ListHauteurPage.Value = 27.94
             Else
-                ListLargeurPage.Value = 0.1 * 85
+                ListLargeurPage.Value = 8.5
                 ListHauteurPage.Value = 11
             End If
 

@@ -54,8 +54,8 @@ Public Class Tableau
         Dim DECALAGEY_IMPRIMANTE As Single
         Dim DPIY_IMPRIMANTE As Integer
 
-        DPIY_IMPRIMANTE = Form1.GetDeviceCaps(hdcIC, 90)
-        DECALAGEY_IMPRIMANTE = Form1.GetDeviceCaps(hdcIC, 113) / DPIY_IMPRIMANTE * 100
+        DPIY_IMPRIMANTE = Form1.GetDeviceCaps(hdcIC, Form1.LOGPIXELSY)
+        DECALAGEY_IMPRIMANTE = Form1.GetDeviceCaps(hdcIC, Form1.PHYSICALOFFSETY) / DPIY_IMPRIMANTE * 100
 
         e.Graphics.ReleaseHdc(hdcIC)
 
@@ -164,16 +164,16 @@ Public Class Tableau
 
 
         If Barcode.Form1.FONT_SIZE_TITRE < 25 Then
-            intervalletitre = Barcode.Form1.ESPACETITRE * (0.1111111111111111 * Barcode.Form1.FONT_SIZE_TITRE + 1 - 1.222222222222222)
+            intervalletitre = Barcode.Form1.ESPACETITRE * ((1 / 9) * Barcode.Form1.FONT_SIZE_TITRE + 1 - 11 / 9)
         Else
-            intervalletitre = Barcode.Form1.ESPACETITRE * 2.5555555555555554
+            intervalletitre = Barcode.Form1.ESPACETITRE * 23 / 9
         End If
 
 
         Dim COEFCADREY As Single
 
         If Barcode.Form1.FONT_SIZE_COMMENTAIRE > 11 Then
-            COEFCADREY = Barcode.Form1.COEFCADREY * (0.03333333333333334 * Barcode.Form1.FONT_SIZE_COMMENTAIRE + 1 - 0.36666666666666675)
+            COEFCADREY = Barcode.Form1.COEFCADREY * ((1 / 30) * Barcode.Form1.FONT_SIZE_COMMENTAIRE + 1 - 11 / 30)
         Else
             COEFCADREY = Barcode.Form1.COEFCADREY
         End If
@@ -203,7 +203,7 @@ Public Class Tableau
 
                 x = 0.04 * LARGEUR_MM * 3.94
                 y = 15 + (60 * (HAUTEUR_MM / 297)) + Barcode.Form1.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
-                If LargeurMesuree <> "0" Then
+                If LargeurMesuree <> 0 Then
                     largeur = LargeurMesuree
                 Else
                     largeur = LARGEURFIXE / 2
@@ -235,7 +235,7 @@ Public Class Tableau
 
                 x = 0.04 * LARGEUR_MM * 3.94
                 y = 10 + (60 * (HAUTEUR_MM / 297)) + Barcode.Form1.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
-                If LargeurMesuree <> "0" Then
+                If LargeurMesuree <> 0 Then
                     largeur = LargeurMesuree
                 Else
                     largeur = LARGEURFIXE / 2
@@ -268,7 +268,7 @@ Public Class Tableau
                 If CODEPLUSLONG Then x = x * 0.8
                 y = 10 + (55 * (HAUTEUR_MM / 297)) + Barcode.Form1.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
 
-                If LargeurMesuree <> "0" Then
+                If LargeurMesuree <> 0 Then
                     largeur = LargeurMesuree
                 Else
                     largeur = LARGEURFIXE / 2
@@ -301,7 +301,7 @@ Public Class Tableau
                 x = 0.04 * LARGEUR_MM * 3.94
                 If CODEPLUSLONG Then x = x * 0.8
                 y = 10 + (55 * (HAUTEUR_MM / 297)) + Barcode.Form1.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
-                If LargeurMesuree <> "0" Then
+                If LargeurMesuree <> 0 Then
                     largeur = LargeurMesuree
                 Else
                     largeur = LARGEURFIXE / 2
@@ -332,7 +332,7 @@ Public Class Tableau
                 x = 0.04 * LARGEUR_MM * 3.94
                 If CODEPLUSLONG Then x = x * 0.8
                 y = 10 + (15 * (HAUTEUR_MM / 297)) + Barcode.Form1.DECALAGE_VERTICAL - DECALAGEY_IMPRIMANTE
-                If LargeurMesuree <> "0" Then
+                If LargeurMesuree <> 0 Then
                     largeur = LargeurMesuree
                 Else
                     largeur = LARGEURFIXE / 2
@@ -609,11 +609,8 @@ Public Class Tableau
 
     Private Sub Tableau_FormClosing(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        Dim Cancel As Boolean = eventArgs.Cancel
-
         Me.Hide()
-        Cancel = True
-        eventArgs.Cancel = Cancel
+        eventArgs.Cancel = True
 
     End Sub
 
@@ -638,7 +635,7 @@ Public Class Tableau
     Private Sub BindingNavigatorAddNewItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorAddNewItem.Click
 
         DataGridViewCode.EndEdit()
-        Dim ROWINI As String
+        Dim ROWINI As Integer
 
         Dim idRowCount As Integer = DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Visible)
         If idRowCount > 0 Then
@@ -686,7 +683,7 @@ Public Class Tableau
 
         Dim idRowCount As Integer = DataGridViewCode.Rows.GetRowCount(DataGridViewElementStates.Visible)
         If idRowCount > 0 Then
-            For i As Single = 0 To DataGridViewCode.RowCount - 1
+            For i As Integer = 0 To DataGridViewCode.RowCount - 1
                 For j As Integer = 0 To DataGridViewCode.ColumnCount - 1
                     If DataGridViewCode.Rows(i).Cells(j).Selected = True Then
                         DataGridViewCode.Rows(i).Selected = True
@@ -696,7 +693,7 @@ Public Class Tableau
             Next
 
             Dim SelectedRowCount As Integer = DataGridViewCode.SelectedRows.Count
-            Dim indice, reponse As String
+            Dim indice As Integer, reponse As MsgBoxResult
 
             If SelectedRowCount < 2 Then
                 indice = DataGridViewCode.CurrentCell.RowIndex
@@ -865,11 +862,11 @@ Public Class Tableau
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        Dim r As String
+        Dim r As DialogResult
         If DataGridViewCode.RowCount > 0 Then
             r = MessageBox.Show("Are you sure you want to delete ALL THE DATA?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
 
-            If r = 7 Then Exit Sub
+            If r = Windows.Forms.DialogResult.No Then Exit Sub
         End If
         DataGridViewCode.Rows.Clear()
     End Sub
