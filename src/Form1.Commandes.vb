@@ -184,8 +184,8 @@ Partial Public Class Form1
 
     Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If RichTextBox1.Text.Length < 2 Then Exit Sub
-        II = 0
-        XX = 0
+        CADRES_IMPRIMES = 0
+        CADRES_SUR_PAGE = 0
         AperçuUnitaire()
 
 
@@ -536,8 +536,8 @@ Partial Public Class Form1
         If secondniveau(15) = False Then Exit Sub
         ' Reading Value takes in a count typed into its box and not yet confirmed.
         NBCODE_BARRES = ListNbCodeBarres.Value
-        II = 0
-        XX = 0
+        CADRES_IMPRIMES = 0
+        CADRES_SUR_PAGE = 0
 
         AperçuUnitaire()
 
@@ -588,8 +588,8 @@ Partial Public Class Form1
         If secondniveau(15) = False Then Exit Sub
         ' Reading Value takes in a count typed into its box and not yet confirmed.
         NBCODE_BARRES = ListNbCodeBarres.Value
-        II = 0
-        XX = 0
+        CADRES_IMPRIMES = 0
+        CADRES_SUR_PAGE = 0
         Imprimer()
 
     End Sub

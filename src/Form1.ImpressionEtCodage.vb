@@ -484,10 +484,10 @@ Partial Public Class Form1
 
         Dim iCol As Integer = 0
 
-        ' II and XX are form fields, so they survive between PrintPage calls. II counts the frames
-        ' printed in the whole job and XX counts the frames on the current page. iCol is local, so
+        ' CADRES_IMPRIMES (the whole job) and CADRES_SUR_PAGE (the current page) are form fields,
+        ' so they survive between PrintPage calls. iCol is local, so
         ' each new page restarts at the first row and column.
-        While II < NB_CODES_BARRES_A_IMPRIMER
+        While CADRES_IMPRIMES < NB_CODES_BARRES_A_IMPRIMER
             ' A new row starts when iCol is a multiple of the column count; with 3 columns that is
             ' at 0, 3 and 6. The first row keeps Y_Ini.
             If Int(iCol / NBCOLONNESApasser) = iCol / NBCOLONNESApasser Then
@@ -606,15 +606,15 @@ Partial Public Class Form1
             espacecomm3 = 0
 
 
-            XX = XX + 1
+            CADRES_SUR_PAGE = CADRES_SUR_PAGE + 1
             e.HasMorePages = False
-            II = II + 1
+            CADRES_IMPRIMES = CADRES_IMPRIMES + 1
             ' When the page is full and some frames remain, ask for another page and leave; the
-            ' next PrintPage call resumes from II. The test runs after II is incremented, so a
+            ' next PrintPage call resumes from CADRES_IMPRIMES. The test runs after it is counted, so a
             ' job that ends exactly at a page boundary gets no blank page.
-            If XX > NB_CADRES_PAR_PAGE - 1 And II < NB_CODES_BARRES_A_IMPRIMER Then
+            If CADRES_SUR_PAGE > NB_CADRES_PAR_PAGE - 1 And CADRES_IMPRIMES < NB_CODES_BARRES_A_IMPRIMER Then
                 e.HasMorePages = True
-                XX = 0
+                CADRES_SUR_PAGE = 0
                 rMyBrushCODEBARRE.Dispose() : rMyBrushCODEBARRETITLE.Dispose() : rMyBrushCODEBARRECOMMENTAIRE.Dispose() : rPen.Dispose()
                 Exit Sub
             End If
@@ -623,8 +623,8 @@ Partial Public Class Form1
         ' Resetting the counters here lets the next preview or print start again from the first
         ' frame.
         e.HasMorePages = False
-        II = 0
-        XX = 0
+        CADRES_IMPRIMES = 0
+        CADRES_SUR_PAGE = 0
         rMyBrushCODEBARRE.Dispose() : rMyBrushCODEBARRETITLE.Dispose() : rMyBrushCODEBARRECOMMENTAIRE.Dispose() : rPen.Dispose()
 
 

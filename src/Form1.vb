@@ -110,8 +110,8 @@ Partial Public Class Form1
     Public FORMAT_PORTRAIT As Boolean = True
     Public COEFCADREX As Single = 1
     Public COEFCADREY As Single = 1
-    Public II As Integer
-    Public XX As Integer
+    Public CADRES_IMPRIMES As Integer
+    Public CADRES_SUR_PAGE As Integer
     Public IMPRIMANTE As String
     Public COULEUR_CODE_BARRE As String
     Public COULEUR_TITRE As String 'Couleur du titre

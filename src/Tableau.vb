@@ -1,8 +1,8 @@
 Imports System.Math
 
 Public Class Tableau
-    Public II As Integer
-    Public XX As Integer
+    Public CADRES_IMPRIMES As Integer
+    Public CADRES_SUR_PAGE As Integer
     Public LIGNECOURANTE As Integer
     Public LIGNECOURANTE_OCCURENCE As Integer
     Private NOMBRECODES As Integer
@@ -511,21 +511,21 @@ Public Class Tableau
                 marge_AUDESSUS_COM = 0
                 marge_ENDESSOUS_code_barre = 0
 
-                XX += 1
+                CADRES_SUR_PAGE += 1
 
                 e.HasMorePages = False
 
-                II += 1
+                CADRES_IMPRIMES += 1
 
 
-                If XX > (nbcadresparpage - 1) And (LIGNECOURANTE < nbcodes Or (LIGNECOURANTE = nbcodes And LIGNECOURANTE_OCCURENCE < NOMBRECODES)) Then
+                If CADRES_SUR_PAGE > (nbcadresparpage - 1) And (LIGNECOURANTE < nbcodes Or (LIGNECOURANTE = nbcodes And LIGNECOURANTE_OCCURENCE < NOMBRECODES)) Then
                     If LIGNECOURANTE_OCCURENCE < NOMBRECODES Then
                         LIGNECOURANTE -= 1
                     Else
                         LIGNECOURANTE_OCCURENCE = 0
                     End If
                     e.HasMorePages = True
-                    XX = 0
+                    CADRES_SUR_PAGE = 0
                     couleur_code.Dispose() : couleur_titre.Dispose() : couleur_commentaire.Dispose() : penCadre.Dispose()
 
                     Exit Sub
@@ -539,8 +539,8 @@ Public Class Tableau
         e.HasMorePages = False
         LIGNECOURANTE_OCCURENCE = 0
         LIGNECOURANTE = 0
-        II = 0
-        XX = 0
+        CADRES_IMPRIMES = 0
+        CADRES_SUR_PAGE = 0
         couleur_code.Dispose() : couleur_titre.Dispose() : couleur_commentaire.Dispose() : penCadre.Dispose()
 
     End Sub
@@ -1393,8 +1393,8 @@ Public Class Tableau
             MsgBox("No data to print", MsgBoxStyle.Information, "Barcode Express")
             Exit Sub
         End If
-        II = 0
-        XX = 0
+        CADRES_IMPRIMES = 0
+        CADRES_SUR_PAGE = 0
         AperçuUnitaire_tableau()
     End Sub
 
@@ -1404,8 +1404,8 @@ Public Class Tableau
             MsgBox("No data to print", MsgBoxStyle.Information, "Barcode Express")
             Exit Sub
         End If
-        II = 0
-        XX = 0
+        CADRES_IMPRIMES = 0
+        CADRES_SUR_PAGE = 0
         Impression_tableau()
     End Sub
 
