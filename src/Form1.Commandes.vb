@@ -482,13 +482,13 @@ Partial Public Class Form1
     End Sub
 
     Private Sub PictureSite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureSite.Click
-        LancerPageWeb3("https://www.barcode-vendor.example/BarcodeExpress.html")
+        LancerPageWeb("https://www.barcode-vendor.example/BarcodeExpress.html")
     End Sub
 
     ''' <summary>
     ''' Opens an address with the system's browser.
     ''' </summary>
-    Sub LancerPageWeb3(ByVal url As String)
+    Sub LancerPageWeb(ByVal url As String)
         Try
             If Environment.OSVersion.Platform = PlatformID.Unix Then
                 Process.Start("xdg-open", url)
@@ -501,23 +501,23 @@ Partial Public Class Form1
     End Sub
 
     Sub Contact()
-        LancerPageWeb3("https://www.barcode-vendor.example/BarcodeExpress.html")
+        LancerPageWeb("https://www.barcode-vendor.example/BarcodeExpress.html")
     End Sub
 
     ''' <summary>
     ''' Themes of the main window: blue (the designer's colours), green and gray.
     ''' </summary>
-    Sub col0()
+    Sub CouleursBleu()
         Me.BackColor = Color.LightSteelBlue
         GroupBox4.BackColor = Color.Silver
     End Sub
 
-    Sub col1()
+    Sub CouleursVert()
         Me.BackColor = Color.DarkSeaGreen
         GroupBox4.BackColor = Color.Honeydew
     End Sub
 
-    Sub col2()
+    Sub CouleursGris()
         Me.BackColor = Color.DarkGray
         GroupBox4.BackColor = Color.Gainsboro
     End Sub

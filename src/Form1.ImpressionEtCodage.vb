@@ -19,16 +19,16 @@ Partial Public Class Form1
         THEME_COULEUR = Val(GetSetting("gxname", "nor", "THC", "0"))
         Select Case THEME_COULEUR
             Case 0
-                Call col0()
+                Call CouleursBleu()
                 BleuToolStripMenuItem.Checked = True
             Case 1
-                Call col1()
+                Call CouleursVert()
                 VertToolStripMenuItem.Checked = True
             Case 2
-                Call col2()
+                Call CouleursGris()
                 GrisToolStripMenuItem.Checked = True
             Case Else
-                Call col0()
+                Call CouleursBleu()
                 BleuToolStripMenuItem.Checked = True
         End Select
             ' Unknown values fall back to EAN-13.

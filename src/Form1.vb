@@ -344,21 +344,21 @@ Partial Public Class Form1
     End Sub
 
     Private Sub VersionComplèteToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VersionComplèteToolStripMenuItem.Click
-        LancerPageWeb3("https://www.barcode-vendor.example/BarcodeExpress.html")
+        LancerPageWeb("https://www.barcode-vendor.example/BarcodeExpress.html")
     End Sub
 
     Private Sub BleuToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BleuToolStripMenuItem.Click
-        col0()
+        CouleursBleu()
         ChoisirTheme(BleuToolStripMenuItem, "0")
     End Sub
 
     Private Sub VertToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VertToolStripMenuItem.Click
-        col1()
+        CouleursVert()
         ChoisirTheme(VertToolStripMenuItem, "1")
     End Sub
 
     Private Sub GrisToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrisToolStripMenuItem.Click
-        col2()
+        CouleursGris()
         ChoisirTheme(GrisToolStripMenuItem, "2")
     End Sub
 
