@@ -56,31 +56,31 @@ Public Class Exporter_Image
                 Dim COULEUR_TEXTE As Color
 
                 Dim Police As String
-                Dim TZ As Integer
-                Dim hauteur, Longueur As Integer, hauteur100, Largeur100 As Integer
+                Dim TaillePolice As Integer
+                Dim hauteur, Longueur As Integer, hauteurEcran, largeurEcran As Integer
 
 
                 COULEUR_TEXTE = Color.Black
                 COULEUR_FOND = Color.White
 
                 Police = Form1.RichTextBox1.Font.Name
-                ' TZ is an Integer, so a fractional font size is rounded to whole points.
-                TZ = Form1.RichTextBox1.Font.Size
-                hauteur100 = Form1.RichTextBox1.Height
-                Largeur100 = Form1.RichTextBox1.Width
+                ' TaillePolice is an Integer, so a fractional font size is rounded to whole points.
+                TaillePolice = Form1.RichTextBox1.Font.Size
+                hauteurEcran = Form1.RichTextBox1.Height
+                largeurEcran = Form1.RichTextBox1.Width
 
                 'Image Base
-                hauteur = Int(hauteur100 * reso / 96)
+                hauteur = Int(hauteurEcran * reso / 96)
                 ' Screen size is taken as 96 DPI and scaled to the chosen resolution, so a control
                 ' 300 wide at 192 DPI gives a bitmap 600 pixels wide.
-                Longueur = Int(Largeur100 * reso / 96)
+                Longueur = Int(largeurEcran * reso / 96)
                 Dim img As New Bitmap(Longueur, hauteur)
                 ' The font size is in points, so setting the resolution makes the text grow with
                 ' the DPI to match the scaled bitmap.
                 img.SetResolution(reso, reso)
 
                 Dim grap As Graphics = Graphics.FromImage(img)
-                Dim typo As New Font(Police, TZ)
+                Dim typo As New Font(Police, TaillePolice)
                 ' The 5,5 offset is in pixels and does not scale with the DPI.
                 Dim point As New PointF(5, 5)
 

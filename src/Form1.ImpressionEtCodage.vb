@@ -146,7 +146,6 @@ Partial Public Class Form1
         Dim TITRE As String
         Dim TexteCommentaire As String
         Dim DPIY_IMPRIMANTE As Integer
-        Dim espace_bord_page_gauche As Integer = 10
 
 
         ' Tag must hold the encoded symbol before printing; its Length is read late-bound.
@@ -205,7 +204,6 @@ Partial Public Class Form1
         pSf.Alignment = StringAlignment.Center
 
 
-        Dim ChaineSaisie As String = TxtChaine.Text
         Dim CODEDESSOUS As String = TextBox_CodeDessous.Text
 
         Dim CHAINE2 As String = TxtChaine.Text
@@ -732,8 +730,6 @@ Partial Public Class Form1
             .PageSettings = pDoc.DefaultPageSettings
         End With
 
-        Dim pd As New PrintDialog
-        pd.Document = pDoc
 
         pPreview.ShowIcon = False
 
@@ -773,8 +769,6 @@ Partial Public Class Form1
             .PageSettings = pDoc.DefaultPageSettings
         End With
 
-        Dim pd As New PrintDialog
-        pd.Document = pDoc
 
         ' Print raises PrintPage once per page until HasMorePages is false; a preview leaves its
         ' own controller on pDoc, so the printer's is set again first.

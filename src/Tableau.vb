@@ -13,7 +13,6 @@ Public Class Tableau
 
     End Sub
     Sub AperçuUnitaire_tableau()
-        Dim pd As System.Windows.Forms.PrintDialog = Nothing
         pDoc.DefaultPageSettings.PaperSize = New System.Drawing.Printing.PaperSize
         pDoc.PrinterSettings.PrinterName = Barcode.Form1.IMPRIMANTE
         pDoc.DefaultPageSettings.PrinterResolution = New System.Drawing.Printing.PrinterResolution With {.X = pDoc.PrinterSettings.DefaultPageSettings.PrinterResolution.X, .Y = pDoc.PrinterSettings.DefaultPageSettings.PrinterResolution.Y}
@@ -26,8 +25,6 @@ Public Class Tableau
             .PageSettings.Landscape = (Not Barcode.Form1.FORMAT_PORTRAIT)
             .PageSettings = pDoc.DefaultPageSettings
         End With
-        pd = New System.Windows.Forms.PrintDialog
-        pd.Document = pDoc
         '---
         pPreview.ShowIcon = False
         If Barcode.Form1.FORMAT_PORTRAIT Then
@@ -47,7 +44,6 @@ Public Class Tableau
 
         DataGridViewCode.EndEdit()
 
-        Dim espaceligne_prod As Integer = 10
 
         Dim hdcIC As IntPtr = e.Graphics.GetHdc 'Démarre la prise en compte dans le contexte 
 
@@ -565,7 +561,6 @@ Public Class Tableau
     End Function
 
     Sub Impression_tableau()
-        Dim pd As System.Windows.Forms.PrintDialog = Nothing
         pDoc.DefaultPageSettings.PaperSize = New System.Drawing.Printing.PaperSize
         pDoc.PrinterSettings.PrinterName = Barcode.Form1.IMPRIMANTE
         pDoc.DefaultPageSettings.PrinterResolution = New System.Drawing.Printing.PrinterResolution With {.X = pDoc.PrinterSettings.DefaultPageSettings.PrinterResolution.X, .Y = pDoc.PrinterSettings.DefaultPageSettings.PrinterResolution.Y}
@@ -579,8 +574,6 @@ Public Class Tableau
             .PageSettings = pDoc.DefaultPageSettings
 
         End With
-        pd = New System.Windows.Forms.PrintDialog
-        pd.Document = pDoc
         pDoc.PrintController = New System.Drawing.Printing.StandardPrintController()
         pDoc.Print()
     End Sub
